@@ -90,6 +90,9 @@ Module global_Renamed
     'result log constants
     Public Const SYSTEMLOG As Short = 1
     Public Const RESULTLOG As Short = 2
+    Public Enum viewType
+        systemLog = global_Renamed.SYSTEMLOG
+    End Enum
 
     'export types
     Public Const EXPORTTYPE_CSV As Byte = 1
@@ -424,6 +427,10 @@ Module global_Renamed
 FileExists:
         On Error GoTo 0
     End Sub
+    ' instrumentAge value whose type names are syslogentrytypes table 0
+    Public Enum InstrumentVersion
+        OldType = 0
+    End Enum
     ' return 0 if age is less than 6 months, else 1
     Public Function instrumentAge(ByVal instrselected As Integer) As Integer
         ' instrsoftware must hold at least six characters, or Substring throws.

@@ -5,6 +5,10 @@ Imports System.Math
 Module serial
     Public Const commsmode_serial As Short = 0
     Public Const commsmode_network As Short = 1
+    Public Enum portcon As Short
+        SERIAL = commsmode_serial
+        NETWORK = commsmode_network
+    End Enum
     Public Const EOT As Byte = 4
 
     'used for serial comms
