@@ -70,7 +70,7 @@ Option Explicit On
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.butOk
-        Me.ClientSize = New System.Drawing.Size(306, 112)
+        Me.ClientSize = New System.Drawing.Size(306, 132)
         Me.ControlBox = False
         Me.Controls.Add(Me.labTitle)
         Me.Controls.Add(Me.labVersion)

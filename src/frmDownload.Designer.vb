@@ -104,7 +104,7 @@ Option Explicit On
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.butClose
-        Me.ClientSize = New System.Drawing.Size(298, 116)
+        Me.ClientSize = New System.Drawing.Size(298, 140)
         Me.ControlBox = False
         Me.Controls.Add(Me.labAddress)
         Me.Controls.Add(Me.comboAddress)

@@ -121,7 +121,7 @@ Option Explicit On
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.butCancel
-        Me.ClientSize = New System.Drawing.Size(282, 124)
+        Me.ClientSize = New System.Drawing.Size(282, 150)
         Me.ControlBox = False
         Me.Controls.Add(Me.labPort)
         Me.Controls.Add(Me.updownPort)
