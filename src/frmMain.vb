@@ -126,6 +126,7 @@ ExportEnd:
 					' up to 100 and j up to 8192 requires the arrays to reach those bounds.
 					For i = instrselected To 99
 						instrserial(i) = instrserial(i + 1)
+						instrsoftware(i) = instrsoftware(i + 1)
                         resultlast(i) = resultlast(i + 1)
                         resultnoof(i) = resultnoof(i + 1)
                         For j = 0 To 8192

@@ -34,7 +34,7 @@ Module Ui
             lines.Add(instruments(i, 1))
         Next
         For i = 1 To 2 * n
-            lines.Add(" 46357.5")
+            lines.Add(Str(Now.AddDays(-1).ToOADate))
         Next
         lines.AddRange({"0", "0", "0", "0"})
         lines.AddRange(Enumerable.Repeat("1", 20 + 22))
@@ -49,6 +49,54 @@ Module Ui
         main.Show()
         Application.DoEvents()
         Return main
+    End Function
+
+    ''' <summary>
+    ''' Starts the main window on two instruments, QD-1 of the old type and QD-2 of the new,
+    ''' each with system-log entries of types 1, 5 and 7 from two days ago, yesterday and today,
+    ''' and two results, the second over its limits. The logs are written with SaveSystemLog and
+    ''' SaveResultLog and cleared from memory, so what shows was read from the files.
+    ''' </summary>
+    Function StartWithLogs(Optional ByVal view As Integer = 1) As frmMain
+        NewConfig()
+        WriteSettings(view, 0, {{"QD-1", "37-681-01"}, {"QD-2", "37-999-01"}})
+        For i = 0 To 1
+            instrserial(i) = "QD-" & (i + 1)
+            syslognoof(i) = 3
+            resultnoof(i) = 2
+            For k = 0 To 2
+                Dim stamp = Today.AddDays(k - 2).AddHours(8 + i)
+                syslog(i, k) = New syslogtype With {.type = {1, 5, 7}(k), .date_Renamed = stamp.ToString("dd/MM/yy"), .time = stamp.ToString("HH:mm:ss"), .user = "USER" & k, .text = "Event " & k, .nowtime = stamp}
+            Next
+            For k = 0 To 1
+                Dim r As New resulttype With {.reading = 12.345 + k, .numformat = 35, .od = 0.5, .tubelength = 100, .stabstatus = "Stable", .peltierstatus = 1,
+                    .batch = "B" & k, .user = "USER" & k, .time = "10:00:0" & k, .date_Renamed = Today.ToString("dd/MM/yy"), .selectedprofilename = "Sugar",
+                    .selectedscale = "ISS", .selectedtc = "2s", .limcount = 1, .limhi = k, .limlo = 4 * k, .nowtime = Today.AddHours(10).AddSeconds(k)}
+                r.Initialize()
+                For c = 0 To 4
+                    r.consts(c) = c / 2
+                    r.temp(c) = "20." & c
+                    r.misc(c) = c + 0.25
+                Next
+                r.consts(5) = 2.5
+                result(i, k) = r
+            Next
+            SaveSystemLog(i)
+            SaveResultLog(i)
+        Next
+        Array.Clear(syslog, 0, syslog.Length)
+        Array.Clear(result, 0, result.Length)
+        Return StartMain()
+    End Function
+
+    ''' <summary>A key as the main window's key handlers get it.</summary>
+    Sub Key(ByVal main As frmMain, ByVal handler As String, ByVal args As EventArgs)
+        main.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, args})
+    End Sub
+
+    ''' <summary>The rows of the list as the user sees them, a string array a row.</summary>
+    Function Rows(ByVal main As frmMain) As String()()
+        Return main.listview.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text).ToArray).ToArray
     End Function
 
     ''' <summary>
@@ -67,15 +115,25 @@ Module Ui
         timer.Start()
     End Sub
 
-    ''' <summary>Presses the button with this text on the next dialog or message box that has one.</summary>
-    Sub Press(ByVal text As String)
-        Later(Of Form)(Sub(f) FindButton(f, text).PerformClick(), Function(f) FindButton(f, text) IsNot Nothing)
+    ''' <summary>
+    ''' Presses the button with this text on the next message box or input box (a form from outside
+    ''' the program) that has one, first typing into its text box when typed is given.
+    ''' </summary>
+    Sub Press(ByVal text As String, Optional ByVal typed As String = Nothing)
+        Later(Of Form)(Sub(f)
+                           If typed IsNot Nothing Then Find(Of TextBox)(f, Function(c) True).Text = typed
+                           FindButton(f, text).PerformClick()
+                       End Sub, Function(f) f.GetType.Assembly IsNot GetType(frmMain).Assembly AndAlso FindButton(f, text) IsNot Nothing)
     End Sub
 
     Function FindButton(ByVal parent As Control, ByVal text As String) As Button
+        Return Find(Of Button)(parent, Function(b) b.Text.Replace("&", "") = text)
+    End Function
+
+    Function Find(Of T As Control)(ByVal parent As Control, ByVal pick As Func(Of T, Boolean)) As T
         For Each c As Control In parent.Controls
-            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text Then Return c
-            Dim inner = FindButton(c, text)
+            If TypeOf c Is T AndAlso pick(c) Then Return c
+            Dim inner = Find(c, pick)
             If inner IsNot Nothing Then Return inner
         Next
         Return Nothing
