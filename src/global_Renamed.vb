@@ -433,8 +433,7 @@ FileExists:
     End Enum
     ' return 0 if age is less than 6 months, else 1
     Public Function instrumentAge(ByVal instrselected As Integer) As Integer
-        ' instrsoftware must hold at least six characters, or Substring throws.
-        Dim strPartNo As String = instrsoftware(instrselected).Substring(0, 6)
+        Dim strPartNo As String = Left(instrsoftware(instrselected), 6)
         Select Case strPartNo
             Case "37-631" ' in service simulator.  To service this, just return 0
                 Return 0

@@ -94,6 +94,21 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Sub FilterOpensOnAFirstStartWithNoInstrument()
+        NewConfig()
+        Dim main = StartMain()
+        Later(Of frmFilter)(Sub(f)
+                                f.optToday.Checked = True
+                                f.butOk.PerformClick()
+                            End Sub)
+        main.butFilter.PerformClick()
+
+        Assert.Equal(1, filtertype(1))
+        Assert.Equal(" Today's only", main.labFilter.Text)
+        main.Hide()
+    End Sub
+
+    <Fact>
     Sub FilterRefusesAnEndDateBeforeTheStart()
         Dim main = StartWithLogs()
         Dim stillOpen As Boolean
