@@ -102,7 +102,7 @@ Module FTDI_D2xx
         lngReturnCode = FT_GetNumDevices(lngNoOfDevices, lngVal, FT_LIST_BY_NUMBER_ONLY)
 
         If lngReturnCode <> FT_OK Then
-            lngNoOfDevices = -1
+            ft_noofdevices = -1
         Else
             ft_noofdevices = lngNoOfDevices
         End If

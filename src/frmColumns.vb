@@ -1,7 +1,11 @@
 Friend Class frmColumns
 	Inherits System.Windows.Forms.Form
 	
+	' The columns as they were when the dialog opened, put back by Cancel after Default.
+	Dim savedcolumns(,) As Byte
+	
 	Private Sub butCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butCancel.Click
+		showcolumn = savedcolumns
 		changed = False
 		Me.Close()
 	End Sub
@@ -59,6 +63,7 @@ Friend Class frmColumns
 	
 	Private Sub frmColumns_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
+		savedcolumns = showcolumn.Clone
 		SetupChks()
 		' Both panels sit at the same spot, so only one is shown, and the height is sized to fit
 		' it.

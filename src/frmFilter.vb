@@ -18,7 +18,7 @@ Friend Class frmFilter
         ElseIf optBetween.Checked = True Then
             ' Only a start strictly later than the end is rejected, so equal dates are allowed.
             ' Exiting here keeps the dialog open, and nothing for this view has been written yet.
-            If DateTime.Compare(DTPickerStart.Value, DTPickerEnd.Value) > 0 Then
+            If DateTime.Compare(DTPickerStart.Value.Date, DTPickerEnd.Value.Date) > 0 Then
                 MsgBox("The start date cannot occur after the end date.", MsgBoxStyle.Information)
                 Exit Sub
             End If
@@ -84,6 +84,12 @@ Friend Class frmFilter
     End Sub
     Private Sub chkPower_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldPower.CheckStateChanged
         If chkOldPower.CheckState = 0 Then chkOldShowAll.CheckState = 0
+    End Sub
+    Private Sub chkSecurity_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldSecurity.CheckStateChanged
+        If chkOldSecurity.CheckState = 0 Then chkOldShowAll.CheckState = 0
+    End Sub
+    Private Sub chkNew_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkNewCalib.CheckStateChanged, chkNewConfig.CheckStateChanged, chkNewError.CheckStateChanged, chkNewPower.CheckStateChanged, chkNewSecurity.CheckStateChanged, chkNewInfo.CheckStateChanged, chkNewFileSaved.CheckStateChanged
+        If eventSender.CheckState = 0 Then chkNewShowAll.CheckState = 0
     End Sub
     Private Sub chkShowAll_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldShowAll.CheckStateChanged, chkNewShowAll.CheckStateChanged
         Dim cb As CheckBox

@@ -31,7 +31,7 @@ Friend Class frmMain
 	Private Sub butExport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butExport.Click
 		Dim i, j As Integer
 		Dim field As String
-		Dim tf As System.IO.StreamWriter
+		Dim tf As System.IO.StreamWriter = Nothing
 		Dim LineOut As String
 		Dim k As Integer
 
@@ -86,6 +86,7 @@ Friend Class frmMain
 		Next j
 		tf.Close()
 ExportEnd:
+        If Not tf Is Nothing Then tf.Close()
         On Error GoTo 0
 		listview.Focus()
 	End Sub

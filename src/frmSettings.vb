@@ -13,6 +13,9 @@ Friend Class frmSettings
 
         'Cancel change settings and leave as they were
         'Set back option to options stored in setting data storage variables.
+        commsport = tempmscommCommport
+        commsbaud = tempmscommBaud
+        commsparity = tempmscommSettings
 
         optCommsSerial.Checked = False
         optCommsNetwork.Checked = False
@@ -55,6 +58,8 @@ Friend Class frmSettings
 
         'Store original serial communications
         tempmscommCommport = commsport
+        tempmscommBaud = commsbaud
+        tempmscommSettings = commsparity
 
         optCommsSerial.Checked = False
         optCommsNetwork.Checked = False

@@ -52,6 +52,7 @@ Module serial
                     winsocket.Connect(ipaddresses(activeinstr), 23) 'connect to dlog and hyperterm are both on 23
                 Catch ex As Exception
                     OK = False
+                    winsocket.Close()
                     winsocket = Nothing
                 End Try
                 If OK = True Then
@@ -140,7 +141,7 @@ Module serial
                     End Try
                 Else
                     'write went wrong!
-                    Debugger.Break()
+                    If Debugger.IsAttached Then Debugger.Break()
                     ok = False
                 End If
             End If
@@ -169,14 +170,17 @@ Module serial
             st.Reset()
             st.Start()
             Do
-                instr = Chr(commport.ReadChar)
-                If instr = Chr(terminator) Then
-                    If terminator = 10 Then
-                        intxt = intxt.TrimEnd(Chr(13))     'strip the carraige return
+                'read only what has arrived, so a line that stops short times out
+                If commport.BytesToRead > 0 Then
+                    instr = Chr(commport.ReadChar)
+                    If instr = Chr(terminator) Then
+                        If terminator = 10 Then
+                            intxt = intxt.TrimEnd(Chr(13))     'strip the carraige return
+                        End If
+                        done = True       'exit loop when we get a line feed or timed out
+                    Else
+                        intxt = intxt & instr
                     End If
-                    done = True       'exit loop when we get a line feed or timed out
-                Else
-                    intxt = intxt & instr
                 End If
                 Application.DoEvents()
                 endtime = st.Elapsed.Seconds
@@ -212,17 +216,21 @@ Module serial
             intxt = ""
             done = False
             Do
-                inbyte = stream.ReadByte()
-                instr = Chr(inbyte)
+                'read only what has arrived, so a line that stops short, or a connection closed
+                'in the middle of one, times out 15 seconds after the last byte
+                If stream.DataAvailable Then
+                    inbyte = stream.ReadByte()
+                    instr = Chr(inbyte)
 
-                st.Reset()
-                st.Start()
+                    st.Reset()
+                    st.Start()
 
-                If instr = Chr(terminator) Then
-                    If terminator = 10 Then intxt = intxt.TrimEnd(Chr(13))     'strip the carraige return
-                    done = True       'exit loop when we get a line feed or timed out
-                Else
-                    intxt = intxt & instr
+                    If instr = Chr(terminator) Then
+                        If terminator = 10 Then intxt = intxt.TrimEnd(Chr(13))     'strip the carraige return
+                        done = True       'exit loop when we get a line feed or timed out
+                    Else
+                        intxt = intxt & instr
+                    End If
                 End If
                 Application.DoEvents()
                 endtime = st.Elapsed.Seconds

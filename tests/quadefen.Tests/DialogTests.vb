@@ -47,6 +47,21 @@ Public Class DialogTests
         Assert.Equal(" COM3: 19200, 7 Bit EP", shown)
         Assert.Equal({3, 19200}, {commsport, commsbaud})
         Assert.Equal(IO.Ports.Parity.Even, commsparity)
+
+        ' what the serial dialog stored goes back when Settings is cancelled
+        Later(Of frmSettings)(Sub(settings)
+                                  Later(Of frmSerial)(Sub(serial)
+                                                          serial.updownPort.Value = 7
+                                                          serial.comboBaud.SelectedItem = "4800"
+                                                          serial.opt8BitNP.Checked = True
+                                                          serial.butOk.PerformClick()
+                                                      End Sub)
+                                  settings.butSerial.PerformClick()
+                                  settings.butCancel.PerformClick()
+                              End Sub)
+        main.butSettings.PerformClick()
+        Assert.Equal({3, 19200}, {commsport, commsbaud})
+        Assert.Equal(IO.Ports.Parity.Even, commsparity)
         main.Hide()
     End Sub
 

@@ -75,4 +75,42 @@ Public Class DownloadTests
         main.Hide()
     End Sub
 
+    ' An instrument on 127.0.0.3 that answers the first command with a line cut short, then
+    ' stays silent for the given time and closes the connection.
+    Private Shared Sub CutShort(ByVal silence As Integer)
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Parse("127.0.0.3"), 23)
+        listener.Start()
+        Dim peer As New Threading.Thread(Sub()
+                                             Using client = listener.AcceptTcpClient()
+                                                 listener.Stop()
+                                                 client.GetStream().Read(New Byte(1) {}, 0, 2)
+                                                 client.GetStream().Write(Text.Encoding.ASCII.GetBytes("QD-9"), 0, 4)
+                                                 Threading.Thread.Sleep(silence)
+                                             End Using
+                                         End Sub) With {.IsBackground = True}
+        peer.Start()
+    End Sub
+
+    <Fact>
+    Sub DownloadOfALineCutShortTimesOutAndStoresNothing()
+        NewConfig()
+        WriteSettings(1, 1, New String(-1, 1) {}, "127.0.0.3")
+        Dim main = StartMain()
+        ' the connection closed in the middle of the line, then one left open and silent
+        For Each silence In {0, 20000}
+            CutShort(silence)
+            Dim said As Boolean
+            Later(Of Form)(Sub(f)
+                               said = True
+                               FindButton(f, "OK").PerformClick()
+                           End Sub, Function(f) f.GetType.Assembly IsNot GetType(frmMain).Assembly)
+            Download(main)
+
+            Assert.True(said)
+            Assert.False(changed)
+            Assert.Equal(0, noofinstr)
+        Next
+        main.Hide()
+    End Sub
+
 End Class

@@ -141,6 +141,16 @@ Public Class MainTests
         Assert.Equal("USER0", Rows(main)(0)(2))
         Assert.Equal(" Some hidden", main.labColumns.Text)
 
+        ' Default then Cancel leaves them as they were when the list is drawn again
+        Later(Of frmColumns)(Sub(f)
+                                 f.butDefault.PerformClick()
+                                 f.butCancel.PerformClick()
+                             End Sub)
+        main.butColumns.PerformClick()
+        main.optResultLog.Checked = True
+        main.optSystemLog.Checked = True
+        Assert.Equal({"Date", "Time", "User", "Text"}, Headers(main))
+
         Later(Of frmColumns)(Sub(f)
                                  f.butDefault.PerformClick()
                                  f.butOk.PerformClick()
