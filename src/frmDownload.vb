@@ -57,11 +57,11 @@ Friend Class frmDownload
 				If Not ok Then Exit For
 				Dim s As New syslogtype
 				s.type = Val(entry(0))
-				s.date_Renamed = entry(1)
+				s.date = entry(1)
 				s.time = entry(2)
 				s.user = entry(3)
 				s.text = entry(4)
-				s.nowtime = EntryTime(s.date_Renamed, s.time)
+				s.nowtime = EntryTime(s.date, s.time)
 				newlog.Add(s)
 			Next
 		End If
@@ -90,14 +90,14 @@ Friend Class frmDownload
 				r.batch = entry(22)
 				r.user = entry(23)
 				r.time = entry(24)
-				r.date_Renamed = entry(25)
+				r.date = entry(25)
 				r.selectedprofilename = entry(26)
 				r.selectedscale = entry(27)
 				r.selectedtc = entry(28)
 				r.limcount = Val(entry(29))
 				r.limlo = Val(entry(30))
 				r.limhi = Val(entry(31))
-				r.nowtime = EntryTime(r.date_Renamed, r.time)
+				r.nowtime = EntryTime(r.date, r.time)
 				newresults.Add(r)
 			Next
 		End If

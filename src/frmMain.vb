@@ -356,7 +356,7 @@ ExportEnd:
 				' conditions as the headers in InitLogDisplay, because copy and export pair each
 				' column with SubItems(i) by position.
 				If displayit Then
-					li = New ListViewItem(syslog(instrselected, j).date_Renamed, "")
+					li = New ListViewItem(syslog(instrselected, j).date, "")
                     li.SubItems.Add(syslog(instrselected, j).time)
                     If showcolumn(1, 2) <> 0 Then li.SubItems.Add(syslogentrytypes(instrumentAge(instrselected), syslog(instrselected, j).type))
                     If showcolumn(1, 3) <> 0 Then li.SubItems.Add(syslog(instrselected, j).user)
@@ -390,7 +390,7 @@ ExportEnd:
 				End If
 
 				If displayit Then
-					li = New ListViewItem(result(instrselected, j).date_Renamed, "")
+					li = New ListViewItem(result(instrselected, j).date, "")
                     li.SubItems.Add(result(instrselected, j).time)
                     If showcolumn(2, 2) <> 0 Then li.SubItems.Add(result(instrselected, j).batch)
                     If showcolumn(2, 3) <> 0 Then li.SubItems.Add(result(instrselected, j).user)
@@ -849,7 +849,7 @@ PathDone:
                 If syslognoof(i) > 8192 Then syslognoof(i) = 8192
                 For j = 0 To syslognoof(i) - 1
                     Input(ff, syslog(i, j).type)
-                    Input(ff, syslog(i, j).date_Renamed)
+                    Input(ff, syslog(i, j).date)
                     Input(ff, syslog(i, j).time)
                     Input(ff, syslog(i, j).user)
                     ' Text fields read with LineInput take the rest of the line, so they may
@@ -889,7 +889,7 @@ PathDone:
                     result(i, j).batch = LineInput(ff)
                     result(i, j).user = LineInput(ff)
                     Input(ff, result(i, j).time)
-                    Input(ff, result(i, j).date_Renamed)
+                    Input(ff, result(i, j).date)
                     result(i, j).selectedprofilename = LineInput(ff)
                     result(i, j).selectedscale = LineInput(ff)
                     result(i, j).selectedtc = LineInput(ff)

@@ -330,7 +330,7 @@ Public Class MainTests
         StartWithLogs().Hide()
 
         Dim s = syslog(1, 2)
-        Assert.Equal({"7", Today.ToString("dd/MM/yy"), "09:00:00", "USER2", "Event 2"}, {s.type.ToString, s.date_Renamed, s.time, s.user, s.text})
+        Assert.Equal({"7", Today.ToString("dd/MM/yy"), "09:00:00", "USER2", "Event 2"}, {s.type.ToString, s.date, s.time, s.user, s.text})
         Assert.Equal(Today.AddHours(9), s.nowtime)
         Dim r = result(1, 1)
         Assert.Equal({13.345, 35, 0.5, 100, 1, 1, 4, 1}, {r.reading, r.numformat, r.od, r.tubelength, r.peltierstatus, r.limcount, r.limlo, r.limhi})

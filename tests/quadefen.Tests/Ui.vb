@@ -66,11 +66,11 @@ Module Ui
             resultnoof(i) = 2
             For k = 0 To 2
                 Dim stamp = Today.AddDays(k - 2).AddHours(8 + i)
-                syslog(i, k) = New syslogtype With {.type = {1, 5, 7}(k), .date_Renamed = stamp.ToString("dd/MM/yy"), .time = stamp.ToString("HH:mm:ss"), .user = "USER" & k, .text = "Event " & k, .nowtime = stamp}
+                syslog(i, k) = New syslogtype With {.type = {1, 5, 7}(k), .date = stamp.ToString("dd/MM/yy"), .time = stamp.ToString("HH:mm:ss"), .user = "USER" & k, .text = "Event " & k, .nowtime = stamp}
             Next
             For k = 0 To 1
                 Dim r As New resulttype With {.reading = 12.345 + k, .numformat = 35, .od = 0.5, .tubelength = 100, .stabstatus = "Stable", .peltierstatus = 1,
-                    .batch = "B" & k, .user = "USER" & k, .time = "10:00:0" & k, .date_Renamed = Today.ToString("dd/MM/yy"), .selectedprofilename = "Sugar",
+                    .batch = "B" & k, .user = "USER" & k, .time = "10:00:0" & k, .date = Today.ToString("dd/MM/yy"), .selectedprofilename = "Sugar",
                     .selectedscale = "ISS", .selectedtc = "2s", .limcount = 1, .limhi = k, .limlo = 4 * k, .nowtime = Today.AddHours(10).AddSeconds(k)}
                 r.Initialize()
                 For c = 0 To 4

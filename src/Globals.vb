@@ -2,7 +2,7 @@
 ''' Shared program state. Per-instrument arrays declared with (NOOFINSTRMAX) hold 101 entries,
 ''' indexed 0 to 100.
 ''' </summary>
-Module global_Renamed
+Module Globals
 
     'resources
     Public Const NOOFINSTRMAX As Short = 100
@@ -37,7 +37,7 @@ Module global_Renamed
         Public batch As String                 'batch, operator, limit etc.
         Public user As String
         Public time As String
-        Public date_Renamed As String
+        Public [date] As String
         Public selectedprofilename As String    'profile in use
         Public selectedscale As String          'scale in use
         Public selectedtc As String             'time constant
@@ -55,7 +55,7 @@ Module global_Renamed
     End Structure
     Structure syslogtype
         Public type As Short ' 1=factory save (general), 2=config, 3=caution, 4= stability,5=power
-        Public date_Renamed As String ' when it occured.
+        Public [date] As String ' when it occured.
         Public time As String
         Public user As String
         Public text As String
@@ -91,7 +91,7 @@ Module global_Renamed
     Public Const SYSTEMLOG As Short = 1
     Public Const RESULTLOG As Short = 2
     Public Enum viewType
-        systemLog = global_Renamed.SYSTEMLOG
+        systemLog = Globals.SYSTEMLOG
     End Enum
 
     'export types
@@ -343,7 +343,7 @@ Module global_Renamed
         PrintLine(sysloglogfile, syslognoof(instrselected)) ' write lines
         For v = 0 To syslognoof(instrselected) - 1
             PrintLine(sysloglogfile, syslog(instrselected, v).type)
-            PrintLine(sysloglogfile, syslog(instrselected, v).date_Renamed)
+            PrintLine(sysloglogfile, syslog(instrselected, v).date)
             PrintLine(sysloglogfile, syslog(instrselected, v).time)
             PrintLine(sysloglogfile, syslog(instrselected, v).user)
             PrintLine(sysloglogfile, syslog(instrselected, v).text)
@@ -402,7 +402,7 @@ Module global_Renamed
             PrintLine(resultlogfile, result(instrselected, v).batch)               'batch, operator, limit etc.
             PrintLine(resultlogfile, result(instrselected, v).user)
             PrintLine(resultlogfile, result(instrselected, v).time)
-            PrintLine(resultlogfile, result(instrselected, v).date_Renamed)
+            PrintLine(resultlogfile, result(instrselected, v).date)
             PrintLine(resultlogfile, result(instrselected, v).selectedprofilename)            'profile in use
             PrintLine(resultlogfile, result(instrselected, v).selectedscale)          'scale in use
             PrintLine(resultlogfile, result(instrselected, v).selectedtc)            'time constant
