@@ -96,10 +96,10 @@ Module FTDI_D2xx
     ' Find the number of FTDI devices
     Public Function ft_noofdevices() As Short
         Dim lngReturnCode As Integer
-        Dim lngVal As String = ""
+        Dim strVal As String = ""
         Dim lngNoOfDevices As Integer
 
-        lngReturnCode = FT_GetNumDevices(lngNoOfDevices, lngVal, FT_LIST_BY_NUMBER_ONLY)
+        lngReturnCode = FT_GetNumDevices(lngNoOfDevices, strVal, FT_LIST_BY_NUMBER_ONLY)
 
         If lngReturnCode <> FT_OK Then
             ft_noofdevices = -1

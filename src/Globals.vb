@@ -331,15 +331,15 @@ Module Globals
     ''' date, time, user, text, timestamp. Fields must not contain line breaks.
     ''' </summary>
     Public Sub SaveSystemLog(ByVal instrselected As Integer)
-        Dim sysloglogfile As Byte, v As Integer, varB As String
+        Dim sysloglogfile As Byte, v As Integer, instrdir As String
 
-        varB = Application.UserAppDataPath + "\" + instrserial(instrselected)
+        instrdir = Application.UserAppDataPath + "\" + instrserial(instrselected)
         sysloglogfile = FreeFile()
 
         ' directory name is the serial number
-        TryMkDir(varB)
+        TryMkDir(instrdir)
         ' TryMkDir must run first, because FileOpen creates the file but not its folder.
-        FileOpen(sysloglogfile, varB & "\system.log", OpenMode.Output)
+        FileOpen(sysloglogfile, instrdir & "\system.log", OpenMode.Output)
         PrintLine(sysloglogfile, syslognoof(instrselected)) ' write lines
         For v = 0 To syslognoof(instrselected) - 1
             PrintLine(sysloglogfile, syslog(instrselected, v).type)
@@ -363,13 +363,13 @@ Module Globals
     ''' and misc arrays allocated.
     ''' </summary>
     Public Sub SaveResultLog(ByVal instrselected As Integer)
-        Dim resultlogfile As Byte, v As Integer, v1 As Integer, varB As String
+        Dim resultlogfile As Byte, v As Integer, v1 As Integer, instrdir As String
 
-        varB = Application.UserAppDataPath + "\" + instrserial(instrselected)
+        instrdir = Application.UserAppDataPath + "\" + instrserial(instrselected)
         resultlogfile = FreeFile()
 
-        TryMkDir(varB)
-        FileOpen(resultlogfile, varB & "\result.log", OpenMode.Output)
+        TryMkDir(instrdir)
+        FileOpen(resultlogfile, instrdir & "\result.log", OpenMode.Output)
 
         'number of results
         PrintLine(resultlogfile, resultnoof(instrselected)) 'write lines

@@ -156,12 +156,12 @@ Friend Class frmFilter
             End If
 
             ' Show All starts ticked only when every slot from 1 to lastOpt is nonzero.
-            Dim tmp As Boolean = True
+            Dim allticked As Boolean = True
             For i = 1 To lastOpt
-                If filteropts(1, i) = 0 Then tmp = False
+                If filteropts(1, i) = 0 Then allticked = False
             Next i
 
-            If tmp Then
+            If allticked Then
                 If instrumentAge(instrselected) = InstrumentVersion.OldType Then
                     chkOldShowAll.CheckState = 1
                 Else

@@ -117,7 +117,7 @@ ExportEnd:
 	Private Sub butRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butRemove.Click
 		Dim temps As String
 		Dim i, j As Integer
-		Dim oldxmlfilename, newxmlfilename As String
+		Dim instrdir, archivedir As String
 
 		If noofinstr > 0 Then
 			If MsgBox("Are you sure that you want to remove this instrument.", MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
@@ -146,12 +146,12 @@ ExportEnd:
 
 					' physically rename serial no. directory to a timestamped archive
 
-                    oldxmlfilename = System.Windows.Forms.Application.UserAppDataPath + "\" + temps
+                    instrdir = System.Windows.Forms.Application.UserAppDataPath + "\" + temps
                     ' The FileTimeUtc prefix makes each archive name unique, so the same serial
                     ' number can be removed more than once.
-                    newxmlfilename = System.Windows.Forms.Application.UserAppDataPath + "\" + Now.ToFileTimeUtc.ToString + "_" + temps
+                    archivedir = System.Windows.Forms.Application.UserAppDataPath + "\" + Now.ToFileTimeUtc.ToString + "_" + temps
                     Try
-                        System.IO.Directory.Move(oldxmlfilename, newxmlfilename)
+                        System.IO.Directory.Move(instrdir, archivedir)
                     Catch exc As Exception
                         ' The instrument is already gone from memory at this point, so a failed
                         ' rename only leaves its directory in place.
@@ -830,19 +830,19 @@ PathDone:
 	Sub LoadLogs()
 		Dim i, j, k As Integer
 		Dim ff As Byte
-		Dim temps, serialno As String
+		Dim temps, instrdir As String
 
 		temps = ""
-		serialno = ""
+		instrdir = ""
 		On Error GoTo LogsError
 
 		' A single file number serves every log, which works because each file is closed before
 		' the next one opens.
 		ff = FreeFile()
         For i = 0 To noofinstr - 1
-            serialno = System.Windows.Forms.Application.UserAppDataPath + "\" + instrserial(i)
-            If IO.File.Exists(serialno + "\system.log") Then
-                FileOpen(ff, serialno + "\system.log", OpenMode.Input)
+            instrdir = System.Windows.Forms.Application.UserAppDataPath + "\" + instrserial(i)
+            If IO.File.Exists(instrdir + "\system.log") Then
+                FileOpen(ff, instrdir + "\system.log", OpenMode.Input)
                 Input(ff, syslognoof(i))
                 ' At most 8192 system log entries are kept per instrument, and any further entries
                 ' in the file are not read.
@@ -862,8 +862,8 @@ PathDone:
                 Next
                 FileClose(ff)
             End If
-            If IO.File.Exists(serialno + "\result.log") Then
-                FileOpen(ff, serialno + "\result.log", OpenMode.Input)
+            If IO.File.Exists(instrdir + "\result.log") Then
+                FileOpen(ff, instrdir + "\result.log", OpenMode.Input)
                 Input(ff, resultnoof(i))
                 For j = 0 To resultnoof(i) - 1
                     Input(ff, result(i, j).reading)

@@ -5,17 +5,17 @@ Option Explicit On
 Friend Class frmSettings
 	Inherits System.Windows.Forms.Form
 
-    Dim tempmscommBaud As String
-    Dim tempmscommSettings As String
-    Dim tempmscommCommport As String
+    Dim savedbaud As Integer
+    Dim savedparity As IO.Ports.Parity
+    Dim savedport As Integer
 
     Private Sub butCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butCancel.Click
 
         'Cancel change settings and leave as they were
         'Set back option to options stored in setting data storage variables.
-        commsport = tempmscommCommport
-        commsbaud = tempmscommBaud
-        commsparity = tempmscommSettings
+        commsport = savedport
+        commsbaud = savedbaud
+        commsparity = savedparity
 
         optCommsSerial.Checked = False
         optCommsNetwork.Checked = False
@@ -57,9 +57,9 @@ Friend Class frmSettings
     Private Sub frmSettings_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         'Store original serial communications
-        tempmscommCommport = commsport
-        tempmscommBaud = commsbaud
-        tempmscommSettings = commsparity
+        savedport = commsport
+        savedbaud = commsbaud
+        savedparity = commsparity
 
         optCommsSerial.Checked = False
         optCommsNetwork.Checked = False
