@@ -347,12 +347,10 @@ Module Globals
             PrintLine(sysloglogfile, syslog(instrselected, v).time)
             PrintLine(sysloglogfile, syslog(instrselected, v).user)
             PrintLine(sysloglogfile, syslog(instrselected, v).text)
-            Dim d As Double
             ' Stored as an OLE Automation date: whole days, with the time of day as the fraction
             ' (0.5 is noon). Str always uses '.' as the decimal point, whatever the regional
             ' setting.
-            d = syslog(instrselected, v).nowtime.ToOADate
-            PrintLine(sysloglogfile, Str(d))
+            PrintLine(sysloglogfile, Str(syslog(instrselected, v).nowtime.ToOADate))
         Next
         FileClose(sysloglogfile)
     End Sub
@@ -410,9 +408,7 @@ Module Globals
             PrintLine(resultlogfile, result(instrselected, v).limcount)                 'check limit number
             PrintLine(resultlogfile, result(instrselected, v).limlo)                   'low limit
             PrintLine(resultlogfile, result(instrselected, v).limhi)                    'high limit
-            Dim d As Double
-            d = result(instrselected, v).nowtime.ToOADate
-            PrintLine(resultlogfile, Str(d))
+            PrintLine(resultlogfile, Str(result(instrselected, v).nowtime.ToOADate))
         Next
         'loop around and write result variables one by one as text lines.
         FileClose(resultlogfile)

@@ -40,21 +40,21 @@ Friend Class frmColumns
 	
 	Private Sub butOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butOk.Click
 		If currentview = 1 Then
-			showcolumn(1, 2) = CBool(chkType.Checked)
-			showcolumn(1, 3) = CBool(chkUser.Checked)
+			showcolumn(1, 2) = chkType.Checked
+			showcolumn(1, 3) = chkUser.Checked
 		Else
-			showcolumn(2, 2) = CBool(chkBatch.Checked)
-			showcolumn(2, 3) = CBool(chkOp.Checked)
-			showcolumn(2, 4) = CBool(chkLimits.Checked)
-			showcolumn(2, 5) = CBool(chkReading.Checked)
+			showcolumn(2, 2) = chkBatch.Checked
+			showcolumn(2, 3) = chkOp.Checked
+			showcolumn(2, 4) = chkLimits.Checked
+			showcolumn(2, 5) = chkReading.Checked
 			
-			showcolumn(2, 10) = CBool(chkStability.Checked)
-			showcolumn(2, 6) = CBool(chkTemp.Checked)
-			showcolumn(2, 7) = CBool(chkOD.Checked)
-			showcolumn(2, 8) = CBool(chkConfig.Checked)
+			showcolumn(2, 10) = chkStability.Checked
+			showcolumn(2, 6) = chkTemp.Checked
+			showcolumn(2, 7) = chkOD.Checked
+			showcolumn(2, 8) = chkConfig.Checked
 			' When this box is hidden it still holds the value SetupChks loaded, so the setting is
 			' written back unchanged.
-			showcolumn(2, 9) = CBool(chkShowRaw.Checked)
+			showcolumn(2, 9) = chkShowRaw.Checked
 		End If
 		changed = True
 		Me.Close()

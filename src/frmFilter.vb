@@ -92,16 +92,10 @@ Friend Class frmFilter
         If eventSender.CheckState = 0 Then chkNewShowAll.CheckState = 0
     End Sub
     Private Sub chkShowAll_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldShowAll.CheckStateChanged, chkNewShowAll.CheckStateChanged
-        Dim cb As CheckBox
-
-        ' This cast relies on the handler being bound only to CheckBox controls.
-        cb = eventSender
-
-
         ' Only ticking fans out to the type boxes, and unticking Show All leaves them as they are.
         ' The boxes ticked here fire their own handlers, but those only react to an unticked
         ' state.
-        If cb.CheckState = 1 Then
+        If eventSender.CheckState = 1 Then
             If instrumentAge(instrselected) = InstrumentVersion.OldType Then
                 chkOldCalib.CheckState = 1
                 chkOldConfig.CheckState = 1

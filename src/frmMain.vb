@@ -72,7 +72,6 @@ Friend Class frmMain
 
 		For j = 0 To listview.Items.Count - 1
 			If listview.Items(j).Selected = True Then
-				i = 0
 				' The Index column counts the exported rows from 1, not their positions in the
 				' list.
 				LineOut = "" + Chr(34) + k.ToString + Chr(34) + field
@@ -84,7 +83,6 @@ Friend Class frmMain
 				k = k + 1
 			End If
 		Next j
-		tf.Close()
 ExportEnd:
         If Not tf Is Nothing Then tf.Close()
         On Error GoTo 0
@@ -305,7 +303,7 @@ ExportEnd:
 	End Sub
 
 	Sub DisplayCurrentLog()
-		Dim i, j As Integer
+		Dim j As Integer
 		Dim li As ListViewItem
 		Dim displayit As Boolean
 		Dim startj, stopj, stepj As Integer
@@ -434,10 +432,10 @@ ExportEnd:
 						li.SubItems.Add(temps)
 					End If
 					If showcolumn(2, 10) <> 0 Then li.SubItems.Add(result(instrselected, j).stabstatus)
-					If showcolumn(2, 6) <> 0 Then li.SubItems.Add(result(instrselected, j).temp(i))
+					If showcolumn(2, 6) <> 0 Then li.SubItems.Add(result(instrselected, j).temp(0))
 					If showcolumn(2, 7) <> 0 Then
                         ' Values of -9999 or below are shown as a dash instead of a number.
-                        If Val(result(instrselected, j).od) > -9999 Then
+                        If result(instrselected, j).od > -9999 Then
                             li.SubItems.Add(result(instrselected, j).od.ToString("0.0", ci))
                         Else
                             li.SubItems.Add("-")
@@ -615,7 +613,6 @@ ExportEnd:
 		noofinstr = 0
 		instrselected = 0
 
-		instrselected = 0
 		uploadwhat = 3
 		currentview = 1
         resultlast(0) = DateSerial(1900, 1, 1)
@@ -741,7 +738,6 @@ SettingsError:
 
 	Private Sub SaveProgramSettings()
 		Dim ff As Byte
-		Dim tempd As Double
 		Dim i As Integer
 		Dim temps As String
 
@@ -766,10 +762,8 @@ SettingsError:
             PrintLine(ff, instrsoftware(i))
         Next
         For i = 0 To noofinstr - 1
-            tempd = resultlast(i).ToOADate
-            PrintLine(ff, Str(tempd))
-            tempd = sysloglast(i).ToOADate
-            PrintLine(ff, Str(tempd))
+            PrintLine(ff, Str(resultlast(i).ToOADate))
+            PrintLine(ff, Str(sysloglast(i).ToOADate))
         Next
         PrintLine(ff, sortorder(1))
         PrintLine(ff, sortorder(2))
@@ -789,10 +783,8 @@ SettingsError:
         PrintLine(ff, exportfilename(1))
         PrintLine(ff, exportfilename(2))
         For i = 1 To 2
-            tempd = filterstart(i).ToOADate
-            PrintLine(ff, Str(tempd))
-            tempd = filterend(i).ToOADate
-            PrintLine(ff, Str(tempd))
+            PrintLine(ff, Str(filterstart(i).ToOADate))
+            PrintLine(ff, Str(filterend(i).ToOADate))
         Next
         PrintLine(ff, servicemode)
         PrintLine(ff, commsmode)
@@ -975,7 +967,6 @@ LogsError:
 
         For j = 0 To listview.Items.Count - 1
             If listview.Items(j).Selected = True Then
-                i = 0
                 LineOut = LineOut + Chr(34) + k.ToString + Chr(34) + field
                 LineOut = LineOut + Chr(34) + listview.Items(j).Text + Chr(34) + field
                 For i = 1 To listview.Columns.Count - 1

@@ -20,7 +20,6 @@ Module serial
     Public Function CommsOpenPort() As Boolean
         Dim OK As Boolean = True
         Dim endtime As Double
-        CommsOpenPort = False
 
         If commsmode = commsmode_serial Then
             'setup serial port
@@ -120,7 +119,7 @@ Module serial
     End Sub
 
     Public Function CommsSendData(ByVal intxt As String) As Boolean
-        Dim netbytes(512) As Byte
+        Dim netbytes() As Byte
         Dim ok As Boolean = True
 
         If commsmode = commsmode_serial Then
