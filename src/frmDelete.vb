@@ -9,14 +9,11 @@ Friend Class frmDelete
 	
 	Private Sub butOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butOk.Click
 		Dim i As Integer
-		'UPGRADE_WARNING: Lower bound of array inp was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BAD-1A5E-4581-A7B7-CDA6E44B48F6"'
-Dim inp(8192) As Boolean
+		Dim inp(8192) As Boolean
 		Dim j As Integer
 		
-		'UPGRADE_WARNING: Lower bound of array resultcopy was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BAD-1A5E-4581-A7B7-CDA6E44B48F6"'
-Dim resultcopy(8192) As resulttype
-		'UPGRADE_WARNING: Lower bound of array syslogcopy was changed from 1 to 0. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BAD-1A5E-4581-A7B7-CDA6E44B48F6"'
-Dim syslogcopy(8192) As syslogtype
+		Dim resultcopy(8192) As resulttype
+		Dim syslogcopy(8192) As syslogtype
 		
 		' Neither option starts checked, so the user must pick one before anything is deleted.
 		If optAllResults.Checked = True Or optUpto.Checked = True Then
