@@ -11,50 +11,50 @@ Friend Class frmColumns
 	End Sub
 	
 	Private Sub butDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butDefault.Click
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			' Indices 0 and 1 have no enabled box in this dialog, so only Default sets them.
-			showcolumn(1, 0) = 1
-			showcolumn(1, 1) = 1
-			showcolumn(1, 2) = 1
-			showcolumn(1, 3) = 1
-			showcolumn(1, 4) = 1
+			showcolumn(SYSTEMLOG, 0) = 1
+			showcolumn(SYSTEMLOG, 1) = 1
+			showcolumn(SYSTEMLOG, 2) = 1
+			showcolumn(SYSTEMLOG, 3) = 1
+			showcolumn(SYSTEMLOG, 4) = 1
 		Else
-			showcolumn(2, 0) = 1
-			showcolumn(2, 1) = 1
-			showcolumn(2, 2) = 1
-			showcolumn(2, 3) = 1
+			showcolumn(RESULTLOG, 0) = 1
+			showcolumn(RESULTLOG, 1) = 1
+			showcolumn(RESULTLOG, 2) = 1
+			showcolumn(RESULTLOG, 3) = 1
 			' Limits is the only results column off by default; debug data at index 9 keeps its
 			' current value.
-			showcolumn(2, 4) = 0
+			showcolumn(RESULTLOG, 4) = 0
 			
-			showcolumn(2, 5) = 1
+			showcolumn(RESULTLOG, 5) = 1
 			' Index 10 is the stability column, so its slot is out of sequence with the boxes
 			' around it.
-			showcolumn(2, 10) = 1
-			showcolumn(2, 6) = 1
-			showcolumn(2, 7) = 1
-			showcolumn(2, 8) = 1
+			showcolumn(RESULTLOG, 10) = 1
+			showcolumn(RESULTLOG, 6) = 1
+			showcolumn(RESULTLOG, 7) = 1
+			showcolumn(RESULTLOG, 8) = 1
 		End If
 		SetupChks()
 	End Sub
 	
 	Private Sub butOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butOk.Click
-		If currentview = 1 Then
-			showcolumn(1, 2) = chkType.Checked
-			showcolumn(1, 3) = chkUser.Checked
+		If currentview = SYSTEMLOG Then
+			showcolumn(SYSTEMLOG, 2) = chkType.Checked
+			showcolumn(SYSTEMLOG, 3) = chkUser.Checked
 		Else
-			showcolumn(2, 2) = chkBatch.Checked
-			showcolumn(2, 3) = chkOp.Checked
-			showcolumn(2, 4) = chkLimits.Checked
-			showcolumn(2, 5) = chkReading.Checked
+			showcolumn(RESULTLOG, 2) = chkBatch.Checked
+			showcolumn(RESULTLOG, 3) = chkOp.Checked
+			showcolumn(RESULTLOG, 4) = chkLimits.Checked
+			showcolumn(RESULTLOG, 5) = chkReading.Checked
 			
-			showcolumn(2, 10) = chkStability.Checked
-			showcolumn(2, 6) = chkTemp.Checked
-			showcolumn(2, 7) = chkOD.Checked
-			showcolumn(2, 8) = chkConfig.Checked
+			showcolumn(RESULTLOG, 10) = chkStability.Checked
+			showcolumn(RESULTLOG, 6) = chkTemp.Checked
+			showcolumn(RESULTLOG, 7) = chkOD.Checked
+			showcolumn(RESULTLOG, 8) = chkConfig.Checked
 			' When this box is hidden it still holds the value SetupChks loaded, so the setting is
 			' written back unchanged.
-			showcolumn(2, 9) = chkShowRaw.Checked
+			showcolumn(RESULTLOG, 9) = chkShowRaw.Checked
 		End If
 		changed = True
 		Me.Close()
@@ -67,7 +67,7 @@ Friend Class frmColumns
 		SetupChks()
 		' Both panels sit at the same spot, so only one is shown, and the height is sized to fit
 		' it.
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			picSystem.Visible = True
 			picResult.Visible = False
 			Me.Height = 180
@@ -85,21 +85,21 @@ Friend Class frmColumns
 		
 	End Sub
 	Sub SetupChks()
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			' Any nonzero entry counts as shown.
-			chkType.Checked = CBool(showcolumn(1, 2))
-			chkUser.Checked = CBool(showcolumn(1, 3))
+			chkType.Checked = CBool(showcolumn(SYSTEMLOG, 2))
+			chkUser.Checked = CBool(showcolumn(SYSTEMLOG, 3))
 		Else
-			chkBatch.Checked = CBool(showcolumn(2, 2))
-			chkOp.Checked = CBool(showcolumn(2, 3))
-			chkLimits.Checked = CBool(showcolumn(2, 4))
-			chkReading.Checked = CBool(showcolumn(2, 5))
+			chkBatch.Checked = CBool(showcolumn(RESULTLOG, 2))
+			chkOp.Checked = CBool(showcolumn(RESULTLOG, 3))
+			chkLimits.Checked = CBool(showcolumn(RESULTLOG, 4))
+			chkReading.Checked = CBool(showcolumn(RESULTLOG, 5))
 			
-			chkStability.Checked = CBool(showcolumn(2, 10))
-			chkTemp.Checked = CBool(showcolumn(2, 6))
-			chkOD.Checked = CBool(showcolumn(2, 7))
-			chkConfig.Checked = CBool(showcolumn(2, 8))
-			chkShowRaw.Checked = CBool(showcolumn(2, 9))
+			chkStability.Checked = CBool(showcolumn(RESULTLOG, 10))
+			chkTemp.Checked = CBool(showcolumn(RESULTLOG, 6))
+			chkOD.Checked = CBool(showcolumn(RESULTLOG, 7))
+			chkConfig.Checked = CBool(showcolumn(RESULTLOG, 8))
+			chkShowRaw.Checked = CBool(showcolumn(RESULTLOG, 9))
 		End If
 	End Sub
 End Class

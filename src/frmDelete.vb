@@ -26,7 +26,7 @@ Friend Class frmDelete
 				Next 
 				
 				'make array of flags (stored in the inp() array)
-				If currentview = 1 Then
+				If currentview = SYSTEMLOG Then
 					For i = 0 To syslognoof(instrselected)
 						If optUpto.Checked = True Then
 							' Strict less-than keeps entries stamped exactly at the cutoff. The
@@ -55,7 +55,7 @@ Friend Class frmDelete
 				' entries stay in their original order.
 				j = 0
 				
-				If currentview = 1 Then
+				If currentview = SYSTEMLOG Then
 					For i = 0 To syslognoof(instrselected) - 1
 						If inp(i) = False Then
 							syslogcopy(j) = syslog(instrselected, i)

@@ -14,7 +14,7 @@ Friend Class frmFilter
     Private Sub butOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butOk.Click
         'Date Filtering
         If optToday.Checked = True Then
-            filtertype(currentview) = 1
+            filtertype(currentview) = FILTERTODAY
         ElseIf optBetween.Checked = True Then
             ' Only a start strictly later than the end is rejected, so equal dates are allowed.
             ' Exiting here keeps the dialog open, and nothing for this view has been written yet.
@@ -23,14 +23,14 @@ Friend Class frmFilter
                 Exit Sub
             End If
 
-            filtertype(currentview) = 2
+            filtertype(currentview) = FILTERBETWEEN
             ' Dropping the time part stores midnight, so a picker set to 14:30 on a day is saved
             ' as 00:00 on that day.
             filterstart(currentview) = DTPickerStart.Value.Date
             filterend(currentview) = DTPickerEnd.Value.Date
         Else
             'all data
-            filtertype(currentview) = 0
+            filtertype(currentview) = FILTERSHOWALL
         End If
 
         'Message Type Filtering
@@ -40,23 +40,23 @@ Friend Class frmFilter
             If instrumentAge(instrselected) = InstrumentVersion.OldType Then
                 ' Slot order differs by instrument age: old uses slots 1 to 8, new uses 1 to 7
                 ' with Information at 5 and Security at 6.
-                filteropts(1, 1) = chkOldCalib.CheckState
-                filteropts(1, 2) = chkOldConfig.CheckState
-                filteropts(1, 3) = chkOldError.CheckState
-                filteropts(1, 4) = chkOldPower.CheckState
+                filteropts(SYSTEMLOG, 1) = chkOldCalib.CheckState
+                filteropts(SYSTEMLOG, 2) = chkOldConfig.CheckState
+                filteropts(SYSTEMLOG, 3) = chkOldError.CheckState
+                filteropts(SYSTEMLOG, 4) = chkOldPower.CheckState
                 ' The single Data Saved box drives both slots 5 and 6 for old instruments.
-                filteropts(1, 5) = chkOldDataSaved.CheckState
-                filteropts(1, 6) = chkOldDataSaved.CheckState
-                filteropts(1, 8) = chkOldSecurity.CheckState
-                filteropts(1, 7) = chkOldInfo.CheckState
+                filteropts(SYSTEMLOG, 5) = chkOldDataSaved.CheckState
+                filteropts(SYSTEMLOG, 6) = chkOldDataSaved.CheckState
+                filteropts(SYSTEMLOG, 8) = chkOldSecurity.CheckState
+                filteropts(SYSTEMLOG, 7) = chkOldInfo.CheckState
             Else
-                filteropts(1, 1) = chkNewCalib.CheckState
-                filteropts(1, 2) = chkNewConfig.CheckState
-                filteropts(1, 3) = chkNewError.CheckState
-                filteropts(1, 4) = chkNewPower.CheckState
-                filteropts(1, 6) = chkNewSecurity.CheckState
-                filteropts(1, 5) = chkNewInfo.CheckState
-                filteropts(1, 7) = chkNewFileSaved.CheckState
+                filteropts(SYSTEMLOG, 1) = chkNewCalib.CheckState
+                filteropts(SYSTEMLOG, 2) = chkNewConfig.CheckState
+                filteropts(SYSTEMLOG, 3) = chkNewError.CheckState
+                filteropts(SYSTEMLOG, 4) = chkNewPower.CheckState
+                filteropts(SYSTEMLOG, 6) = chkNewSecurity.CheckState
+                filteropts(SYSTEMLOG, 5) = chkNewInfo.CheckState
+                filteropts(SYSTEMLOG, 7) = chkNewFileSaved.CheckState
 
             End If
         End If
@@ -126,33 +126,33 @@ Friend Class frmFilter
                 picSysLogOld.Visible = True
                 picSysLogNew.Visible = False
 
-                chkOldCalib.CheckState = filteropts(1, 1)
-                chkOldConfig.CheckState = filteropts(1, 2)
-                chkOldError.CheckState = filteropts(1, 3)
-                chkOldPower.CheckState = filteropts(1, 4)
+                chkOldCalib.CheckState = filteropts(SYSTEMLOG, 1)
+                chkOldConfig.CheckState = filteropts(SYSTEMLOG, 2)
+                chkOldError.CheckState = filteropts(SYSTEMLOG, 3)
+                chkOldPower.CheckState = filteropts(SYSTEMLOG, 4)
                 ' Old instruments show Data Saved as ticked if either slot 5 or slot 6 is set.
-                chkOldDataSaved.CheckState = (filteropts(1, 5) Or filteropts(1, 6))
-                chkOldSecurity.CheckState = filteropts(1, 8)
-                chkOldInfo.CheckState = filteropts(1, 7)
+                chkOldDataSaved.CheckState = (filteropts(SYSTEMLOG, 5) Or filteropts(SYSTEMLOG, 6))
+                chkOldSecurity.CheckState = filteropts(SYSTEMLOG, 8)
+                chkOldInfo.CheckState = filteropts(SYSTEMLOG, 7)
                 lastOpt = 8
             Else
                 picSysLogOld.Visible = False
                 picSysLogNew.Visible = True
 
-                chkNewCalib.CheckState = filteropts(1, 1)
-                chkNewConfig.CheckState = filteropts(1, 2)
-                chkNewError.CheckState = filteropts(1, 3)
-                chkNewPower.CheckState = filteropts(1, 4)
-                chkNewSecurity.CheckState = filteropts(1, 6)
-                chkNewInfo.CheckState = filteropts(1, 5)
-                chkNewFileSaved.CheckState = filteropts(1, 7)
+                chkNewCalib.CheckState = filteropts(SYSTEMLOG, 1)
+                chkNewConfig.CheckState = filteropts(SYSTEMLOG, 2)
+                chkNewError.CheckState = filteropts(SYSTEMLOG, 3)
+                chkNewPower.CheckState = filteropts(SYSTEMLOG, 4)
+                chkNewSecurity.CheckState = filteropts(SYSTEMLOG, 6)
+                chkNewInfo.CheckState = filteropts(SYSTEMLOG, 5)
+                chkNewFileSaved.CheckState = filteropts(SYSTEMLOG, 7)
                 lastOpt = 7
             End If
 
             ' Show All starts ticked only when every slot from 1 to lastOpt is nonzero.
             Dim allticked As Boolean = True
             For i = 1 To lastOpt
-                If filteropts(1, i) = 0 Then allticked = False
+                If filteropts(SYSTEMLOG, i) = 0 Then allticked = False
             Next i
 
             If allticked Then
@@ -173,10 +173,10 @@ Friend Class frmFilter
         End If
 
         ' date range filtering
-        If filtertype(currentview) = 1 Then
+        If filtertype(currentview) = FILTERTODAY Then
             ' Any stored value other than 0 or 1 selects Between.
             optToday.Checked = True
-        ElseIf filtertype(currentview) = 0 Then
+        ElseIf filtertype(currentview) = FILTERSHOWALL Then
             optAllResults.Checked = True
         Else
             optBetween.Checked = True

@@ -53,7 +53,7 @@ Friend Class frmMain
 		exportfilename(currentview) = commondialogSave.FileName
         ' FilterIndex 1 is the CSV entry in the filter list, and any other index selects tab
         ' separation.
-        If exportfiletype(currentview) = 1 Then
+        If exportfiletype(currentview) = EXPORTTYPE_CSV Then
             field = ","
         Else
             field = vbTab
@@ -193,9 +193,9 @@ ExportEnd:
 		' Index 0 is "Oldest first" and 1 is "Newest first". The setting is stored separately for
 		' each view.
 		If comboSortOrder.SelectedIndex = 0 Then
-			sortorder(currentview) = 0
+			sortorder(currentview) = SORTOLDESTFIRST
 		Else
-			sortorder(currentview) = 1
+			sortorder(currentview) = SORTNEWESTFIRST
 		End If
 		If Not dontupdate Then DisplayCurrentLog()
 	End Sub
@@ -246,7 +246,7 @@ ExportEnd:
 		' This suppresses redraws from the radio buttons and the sort combo until the settings,
 		' the logs and the instrument list are all in place. The list is then drawn once.
 		dontupdate = True
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			optSystemLog.Checked = True
 		Else
 			optResultLog.Checked = True
@@ -259,7 +259,7 @@ ExportEnd:
 	End Sub
 
 	Private Sub frmMain_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			' This assumes the Text column added last by InitLogDisplay, using the same 480-pixel
 			' allowance.
 			listview.Columns.Item(listview.Columns.Count - 1).Width = Me.Width - 480
@@ -317,9 +317,9 @@ ExportEnd:
 		listview.Items.Clear()
 		InitLogDisplay()
 
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			' display system log
-			If sortorder(1) = 0 Then
+			If sortorder(SYSTEMLOG) = SORTOLDESTFIRST Then
 				startj = 0
 				stopj = syslognoof(instrselected) - 1
 				stepj = 1
@@ -335,12 +335,12 @@ ExportEnd:
 
 				' Filter type 0 shows everything, 1 shows only entries dated today, and 2 shows an
 				' inclusive date range compared on dates alone.
-				If (filtertype(1) = 1) Then
+				If (filtertype(SYSTEMLOG) = FILTERTODAY) Then
 					' show only those entries that have been added that day
                     If DateDiff(DateInterval.Day, syslog(instrselected, j).nowtime.Date, Now.Date) = 0 Then displayit = True
-				ElseIf (filtertype(1) = 2) Then
+				ElseIf (filtertype(SYSTEMLOG) = FILTERBETWEEN) Then
 					' show only those entries that have been added in a date range
-					If syslog(instrselected, j).nowtime.Date >= filterstart(1) And syslog(instrselected, j).nowtime.Date <= filterend(1) Then
+					If syslog(instrselected, j).nowtime.Date >= filterstart(SYSTEMLOG) And syslog(instrselected, j).nowtime.Date <= filterend(SYSTEMLOG) Then
 						displayit = True
 					End If
 				Else
@@ -348,7 +348,7 @@ ExportEnd:
 				End If
 				' An event type is shown only when its filteropts entry is exactly 1. The result
 				' log has no per-type filter.
-				If filteropts(1, syslog(instrselected, j).type) <> 1 Then displayit = False
+				If filteropts(SYSTEMLOG, syslog(instrselected, j).type) <> 1 Then displayit = False
 
 				' Subitems must be added in the same order and under the same showcolumn
 				' conditions as the headers in InitLogDisplay, because copy and export pair each
@@ -356,15 +356,15 @@ ExportEnd:
 				If displayit Then
 					li = New ListViewItem(syslog(instrselected, j).date, "")
                     li.SubItems.Add(syslog(instrselected, j).time)
-                    If showcolumn(1, 2) <> 0 Then li.SubItems.Add(syslogentrytypes(instrumentAge(instrselected), syslog(instrselected, j).type))
-                    If showcolumn(1, 3) <> 0 Then li.SubItems.Add(syslog(instrselected, j).user)
+                    If showcolumn(SYSTEMLOG, 2) <> 0 Then li.SubItems.Add(syslogentrytypes(instrumentAge(instrselected), syslog(instrselected, j).type))
+                    If showcolumn(SYSTEMLOG, 3) <> 0 Then li.SubItems.Add(syslog(instrselected, j).user)
 					li.SubItems.Add(syslog(instrselected, j).text)
 					listview.Items.Add(li)
 				End If
 			Next j
 		Else
 			' display result log
-			If sortorder(2) = 0 Then
+			If sortorder(RESULTLOG) = SORTOLDESTFIRST Then
 				startj = 0
 				stopj = resultnoof(instrselected) - 1
 				stepj = 1
@@ -377,12 +377,12 @@ ExportEnd:
 			For j = startj To stopj Step stepj
 				displayit = False
 
-				If (filtertype(2) = 1) Then
+				If (filtertype(RESULTLOG) = FILTERTODAY) Then
 					' show only those entries that have been added that day
                     If DateDiff(DateInterval.Day, result(instrselected, j).nowtime.Date, Now.Date) = 0 Then displayit = True
-				ElseIf (filtertype(2) = 2) Then
+				ElseIf (filtertype(RESULTLOG) = FILTERBETWEEN) Then
 					' show only those entries that have been added in a date range
-					If result(instrselected, j).nowtime.Date >= filterstart(2) And result(instrselected, j).nowtime.Date <= filterend(2) Then displayit = True
+					If result(instrselected, j).nowtime.Date >= filterstart(RESULTLOG) And result(instrselected, j).nowtime.Date <= filterend(RESULTLOG) Then displayit = True
 				Else
 					displayit = True
 				End If
@@ -390,9 +390,9 @@ ExportEnd:
 				If displayit Then
 					li = New ListViewItem(result(instrselected, j).date, "")
                     li.SubItems.Add(result(instrselected, j).time)
-                    If showcolumn(2, 2) <> 0 Then li.SubItems.Add(result(instrselected, j).batch)
-                    If showcolumn(2, 3) <> 0 Then li.SubItems.Add(result(instrselected, j).user)
-					If showcolumn(2, 4) <> 0 Then
+                    If showcolumn(RESULTLOG, 2) <> 0 Then li.SubItems.Add(result(instrselected, j).batch)
+                    If showcolumn(RESULTLOG, 3) <> 0 Then li.SubItems.Add(result(instrselected, j).user)
+					If showcolumn(RESULTLOG, 4) <> 0 Then
 						' Bit 1 maps to R, bit 2 to T and bit 4 to O. A high flag takes precedence
 						' over a low one, and "o" means neither is set. For example, limhi 1 with
 						' limlo 4 gives "Fail - R+/To/O-".
@@ -426,14 +426,14 @@ ExportEnd:
 							li.SubItems.Add("OK")
 						End If
 					End If
-					If showcolumn(2, 5) <> 0 Then
+					If showcolumn(RESULTLOG, 5) <> 0 Then
 						temps = ""
 						variabledisplay(result(instrselected, j).reading, result(instrselected, j).numformat, temps)
 						li.SubItems.Add(temps)
 					End If
-					If showcolumn(2, 10) <> 0 Then li.SubItems.Add(result(instrselected, j).stabstatus)
-					If showcolumn(2, 6) <> 0 Then li.SubItems.Add(result(instrselected, j).temp(0))
-					If showcolumn(2, 7) <> 0 Then
+					If showcolumn(RESULTLOG, 10) <> 0 Then li.SubItems.Add(result(instrselected, j).stabstatus)
+					If showcolumn(RESULTLOG, 6) <> 0 Then li.SubItems.Add(result(instrselected, j).temp(0))
+					If showcolumn(RESULTLOG, 7) <> 0 Then
                         ' Values of -9999 or below are shown as a dash instead of a number.
                         If result(instrselected, j).od > -9999 Then
                             li.SubItems.Add(result(instrselected, j).od.ToString("0.0", ci))
@@ -441,14 +441,14 @@ ExportEnd:
                             li.SubItems.Add("-")
                         End If
                     End If
-                    If showcolumn(2, 8) <> 0 Then
+                    If showcolumn(RESULTLOG, 8) <> 0 Then
                         If Val(result(instrselected, j).temp(4)) > 0 Then
                             li.SubItems.Add((result(instrselected, j).selectedprofilename + "  (" + result(instrselected, j).selectedscale + " " + result(instrselected, j).selectedtc + " " + result(instrselected, j).temp(4).ToString(ci) + ")"))
                         Else
                             li.SubItems.Add((result(instrselected, j).selectedprofilename + "  (" + result(instrselected, j).selectedscale + " " + result(instrselected, j).selectedtc + ")"))
                         End If
                     End If
-					If showcolumn(2, 9) <> 0 Then
+					If showcolumn(RESULTLOG, 9) <> 0 Then
 						li.SubItems.Add(result(instrselected, j).misc(0).ToString("0.00", ci))
                         li.SubItems.Add(result(instrselected, j).misc(1).ToString("0.00", ci))
 						li.SubItems.Add(result(instrselected, j).misc(2).ToString("0.00000", ci))
@@ -480,24 +480,24 @@ ExportEnd:
 	Sub InitLogDisplay()
 		listview.View = System.Windows.Forms.View.Details
 		listview.Columns.Clear()
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			listview.Columns.Add("", "Date", 55)
 			listview.Columns.Add("", "Time", 60)
-            If showcolumn(1, 2) <> 0 Then listview.Columns.Add("", "Type", 80)
-            If showcolumn(1, 3) <> 0 Then listview.Columns.Add("", "User", 90)
+            If showcolumn(SYSTEMLOG, 2) <> 0 Then listview.Columns.Add("", "Type", 80)
+            If showcolumn(SYSTEMLOG, 3) <> 0 Then listview.Columns.Add("", "User", 90)
 			listview.Columns.Add("", "Text", Me.Width - 480)
 		Else
             listview.Columns.Add("", "Date", 55)
             listview.Columns.Add("", "Time", 60)
-            If showcolumn(2, 2) <> 0 Then listview.Columns.Add("", "Batch", 55)
-            If showcolumn(2, 3) <> 0 Then listview.Columns.Add("", "Op.", 55)
-            If showcolumn(2, 4) <> 0 Then listview.Columns.Add("", "Limits", 65)
-            If showcolumn(2, 5) <> 0 Then listview.Columns.Add("", "Reading", 65)
-            If showcolumn(2, 10) <> 0 Then listview.Columns.Add("", "Stability", 55)
-            If showcolumn(2, 6) <> 0 Then listview.Columns.Add("", "Temp.", 50)
-            If showcolumn(2, 7) <> 0 Then listview.Columns.Add("", "OD", 40)
-            If showcolumn(2, 8) <> 0 Then listview.Columns.Add("", "Config", 200)
-            If showcolumn(2, 9) <> 0 Then
+            If showcolumn(RESULTLOG, 2) <> 0 Then listview.Columns.Add("", "Batch", 55)
+            If showcolumn(RESULTLOG, 3) <> 0 Then listview.Columns.Add("", "Op.", 55)
+            If showcolumn(RESULTLOG, 4) <> 0 Then listview.Columns.Add("", "Limits", 65)
+            If showcolumn(RESULTLOG, 5) <> 0 Then listview.Columns.Add("", "Reading", 65)
+            If showcolumn(RESULTLOG, 10) <> 0 Then listview.Columns.Add("", "Stability", 55)
+            If showcolumn(RESULTLOG, 6) <> 0 Then listview.Columns.Add("", "Temp.", 50)
+            If showcolumn(RESULTLOG, 7) <> 0 Then listview.Columns.Add("", "OD", 40)
+            If showcolumn(RESULTLOG, 8) <> 0 Then listview.Columns.Add("", "Config", 200)
+            If showcolumn(RESULTLOG, 9) <> 0 Then
                 listview.Columns.Add("", "pix", 60)
                 listview.Columns.Add("", "linpix", 60)
                 listview.Columns.Add("", "ns", 60)
@@ -514,7 +514,7 @@ ExportEnd:
 
 	Private Sub optResultLog_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optResultLog.CheckedChanged
 		If eventSender.Checked Then
-			currentview = 2
+			currentview = RESULTLOG
 			If Not dontupdate Then
 				DisplayCurrentLog()
 				' The log is drawn first. The settings refresh that follows is kept from
@@ -528,7 +528,7 @@ ExportEnd:
 
 	Private Sub optSystemLog_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optSystemLog.CheckedChanged
 		If eventSender.Checked Then
-			currentview = 1
+			currentview = SYSTEMLOG
 			If Not dontupdate Then
 				DisplayCurrentLog()
 				dontupdate = True
@@ -546,13 +546,13 @@ ExportEnd:
 		' Setting SelectedIndex raises comboSortOrder_SelectedIndexChanged. Callers set dontupdate
 		' beforehand when they do not want that handler to redraw the list.
 		comboSortOrder.SelectedIndex = sortorder(currentview)
-		If filtertype(currentview) = 0 Then
-			If currentview = 1 Then
+		If filtertype(currentview) = FILTERSHOWALL Then
+			If currentview = SYSTEMLOG Then
 				filtered = False
 				For j = 1 To 5
 					' In the system view, hiding any of event types 1 to 5 makes the label read
 					' "Filtered".
-					If filteropts(1, j) = 0 Then filtered = True
+					If filteropts(SYSTEMLOG, j) = 0 Then filtered = True
 				Next
 				If filtered Then
 					labFilter.Text = " Filtered"
@@ -562,21 +562,21 @@ ExportEnd:
 			Else
 				labFilter.Text = " Show all"
 			End If
-		ElseIf filtertype(currentview) = 2 Then
+		ElseIf filtertype(currentview) = FILTERBETWEEN Then
 			labFilter.Text = " Between..."
 		Else
 			labFilter.Text = " Today's only"
 		End If
 
 		allshown = True
-		If currentview = 1 Then
+		If currentview = SYSTEMLOG Then
 			For j = 0 To 4
-				If showcolumn(1, j) = 0 Then allshown = False
+				If showcolumn(SYSTEMLOG, j) = 0 Then allshown = False
 			Next
 		Else
 			' Only indices 0 to 8 are checked, so hiding column 9 or 10 still reports "All shown".
 			For j = 0 To 8
-				If showcolumn(2, j) = 0 Then allshown = False
+				If showcolumn(RESULTLOG, j) = 0 Then allshown = False
 			Next
 		End If
 		If allshown Then
@@ -614,42 +614,42 @@ ExportEnd:
 		instrselected = 0
 
 		uploadwhat = 3
-		currentview = 1
+		currentview = SYSTEMLOG
         resultlast(0) = DateSerial(1900, 1, 1)
         sysloglast(0) = DateSerial(1900, 1, 1)
-		sortorder(1) = 0
-		sortorder(2) = 0
-		filtertype(1) = 0
-		filtertype(2) = 0
+		sortorder(SYSTEMLOG) = SORTOLDESTFIRST
+		sortorder(RESULTLOG) = SORTOLDESTFIRST
+		filtertype(SYSTEMLOG) = FILTERSHOWALL
+		filtertype(RESULTLOG) = FILTERSHOWALL
 		For j = 0 To 9
-			filteropts(1, j) = 1
-			filteropts(2, j) = 1
+			filteropts(SYSTEMLOG, j) = 1
+			filteropts(RESULTLOG, j) = 1
 		Next j
-		commsmode = 0
-        showcolumn(1, 0) = 1
-        showcolumn(1, 1) = 1
-		showcolumn(1, 2) = 1
-		showcolumn(1, 3) = 1
-        showcolumn(1, 4) = 1
-        showcolumn(2, 0) = 1
-        showcolumn(2, 1) = 1
-		showcolumn(2, 2) = 1
-		showcolumn(2, 3) = 1
-		showcolumn(2, 4) = 0
-		showcolumn(2, 5) = 1
-		showcolumn(2, 10) = 1
-		showcolumn(2, 6) = 1
-		showcolumn(2, 7) = 1
-        showcolumn(2, 8) = 1
+		commsmode = commsmode_serial
+        showcolumn(SYSTEMLOG, 0) = 1
+        showcolumn(SYSTEMLOG, 1) = 1
+		showcolumn(SYSTEMLOG, 2) = 1
+		showcolumn(SYSTEMLOG, 3) = 1
+        showcolumn(SYSTEMLOG, 4) = 1
+        showcolumn(RESULTLOG, 0) = 1
+        showcolumn(RESULTLOG, 1) = 1
+		showcolumn(RESULTLOG, 2) = 1
+		showcolumn(RESULTLOG, 3) = 1
+		showcolumn(RESULTLOG, 4) = 0
+		showcolumn(RESULTLOG, 5) = 1
+		showcolumn(RESULTLOG, 10) = 1
+		showcolumn(RESULTLOG, 6) = 1
+		showcolumn(RESULTLOG, 7) = 1
+        showcolumn(RESULTLOG, 8) = 1
         copyheadings = 0
-		exportfiletype(1) = 1
-		exportfiletype(2) = 1
-		exportfilename(1) = workingdir + "system.csv"
-		exportfilename(2) = workingdir + "result.csv"
-		filterstart(1) = Date.FromOADate(Now.ToOADate - 7)
-        filterend(1) = Now
-		filterstart(2) = Date.FromOADate(Now.ToOADate - 7)
-        filterend(2) = Now
+		exportfiletype(SYSTEMLOG) = EXPORTTYPE_CSV
+		exportfiletype(RESULTLOG) = EXPORTTYPE_CSV
+		exportfilename(SYSTEMLOG) = workingdir + "system.csv"
+		exportfilename(RESULTLOG) = workingdir + "result.csv"
+		filterstart(SYSTEMLOG) = Date.FromOADate(Now.ToOADate - 7)
+        filterend(SYSTEMLOG) = Now
+		filterstart(RESULTLOG) = Date.FromOADate(Now.ToOADate - 7)
+        filterend(RESULTLOG) = Now
 		servicemode = 0
 
         ff = FreeFile()
@@ -683,23 +683,23 @@ ReadSettings:
             Input(ff, tempd)
             sysloglast(i) = Date.FromOADate(tempd)
         Next
-        Input(ff, sortorder(1))
-        Input(ff, sortorder(2))
-        Input(ff, filtertype(1))
-        Input(ff, filtertype(2))
+        Input(ff, sortorder(SYSTEMLOG))
+        Input(ff, sortorder(RESULTLOG))
+        Input(ff, filtertype(SYSTEMLOG))
+        Input(ff, filtertype(RESULTLOG))
         For j = 0 To 9
-            Input(ff, filteropts(1, j))
-            Input(ff, filteropts(2, j))
+            Input(ff, filteropts(SYSTEMLOG, j))
+            Input(ff, filteropts(RESULTLOG, j))
         Next j
         For j = 0 To 10
-            Input(ff, showcolumn(1, j))
-            Input(ff, showcolumn(2, j))
+            Input(ff, showcolumn(SYSTEMLOG, j))
+            Input(ff, showcolumn(RESULTLOG, j))
         Next j
         Input(ff, copyheadings)
-        Input(ff, exportfiletype(1))
-        Input(ff, exportfiletype(2))
-        Input(ff, exportfilename(1))
-        Input(ff, exportfilename(2))
+        Input(ff, exportfiletype(SYSTEMLOG))
+        Input(ff, exportfiletype(RESULTLOG))
+        Input(ff, exportfilename(SYSTEMLOG))
+        Input(ff, exportfilename(RESULTLOG))
         For j = 1 To 2
             Input(ff, temps)
             ' Dates are stored as OLE Automation numbers written by Str, which always uses a "."
@@ -722,7 +722,7 @@ ReadSettings:
                 ipaddresses(j) = ""
             Next j
         End If
-        If (commsmode <> 0) And commsmode <> 1 Then commsmode = 0
+        If (commsmode <> commsmode_serial) And commsmode <> commsmode_network Then commsmode = commsmode_serial
         FileClose(ff)
         Exit Sub
 
@@ -765,23 +765,23 @@ SettingsError:
             PrintLine(ff, Str(resultlast(i).ToOADate))
             PrintLine(ff, Str(sysloglast(i).ToOADate))
         Next
-        PrintLine(ff, sortorder(1))
-        PrintLine(ff, sortorder(2))
-        PrintLine(ff, filtertype(1))
-        PrintLine(ff, filtertype(2))
+        PrintLine(ff, sortorder(SYSTEMLOG))
+        PrintLine(ff, sortorder(RESULTLOG))
+        PrintLine(ff, filtertype(SYSTEMLOG))
+        PrintLine(ff, filtertype(RESULTLOG))
         For i = 0 To 9
-            PrintLine(ff, filteropts(1, i))
-            PrintLine(ff, filteropts(2, i))
+            PrintLine(ff, filteropts(SYSTEMLOG, i))
+            PrintLine(ff, filteropts(RESULTLOG, i))
         Next
         For i = 0 To 10
-            PrintLine(ff, showcolumn(1, i))
-            PrintLine(ff, showcolumn(2, i))
+            PrintLine(ff, showcolumn(SYSTEMLOG, i))
+            PrintLine(ff, showcolumn(RESULTLOG, i))
         Next
         PrintLine(ff, copyheadings)
-        PrintLine(ff, exportfiletype(1))
-        PrintLine(ff, exportfiletype(2))
-        PrintLine(ff, exportfilename(1))
-        PrintLine(ff, exportfilename(2))
+        PrintLine(ff, exportfiletype(SYSTEMLOG))
+        PrintLine(ff, exportfiletype(RESULTLOG))
+        PrintLine(ff, exportfilename(SYSTEMLOG))
+        PrintLine(ff, exportfilename(RESULTLOG))
         For i = 1 To 2
             PrintLine(ff, Str(filterstart(i).ToOADate))
             PrintLine(ff, Str(filterend(i).ToOADate))

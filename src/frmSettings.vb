@@ -19,7 +19,7 @@ Friend Class frmSettings
 
         optCommsSerial.Checked = False
         optCommsNetwork.Checked = False
-        If commsmode = 1 Then
+        If commsmode = portcon.NETWORK Then
             optCommsNetwork.Checked = True
         Else
             optCommsSerial.Checked = True
