@@ -12,49 +12,49 @@ Friend Class frmColumns
 	
 	Private Sub butDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butDefault.Click
 		If currentview = SYSTEMLOG Then
-			' Indices 0 and 1 have no enabled box in this dialog, so only Default sets them.
-			showcolumn(SYSTEMLOG, 0) = 1
-			showcolumn(SYSTEMLOG, 1) = 1
-			showcolumn(SYSTEMLOG, 2) = 1
-			showcolumn(SYSTEMLOG, 3) = 1
-			showcolumn(SYSTEMLOG, 4) = 1
+			' Date and time have no enabled box in this dialog, so only Default sets them.
+			showcolumn(SYSTEMLOG, FIELD_DATE) = 1
+			showcolumn(SYSTEMLOG, FIELD_TIME) = 1
+			showcolumn(SYSTEMLOG, FIELD_TYPE) = 1
+			showcolumn(SYSTEMLOG, FIELD_USER) = 1
+			showcolumn(SYSTEMLOG, FIELD_TEXT) = 1
 		Else
-			showcolumn(RESULTLOG, 0) = 1
-			showcolumn(RESULTLOG, 1) = 1
-			showcolumn(RESULTLOG, 2) = 1
-			showcolumn(RESULTLOG, 3) = 1
+			showcolumn(RESULTLOG, FIELD_DATE) = 1
+			showcolumn(RESULTLOG, FIELD_TIME) = 1
+			showcolumn(RESULTLOG, FIELD_BATCH) = 1
+			showcolumn(RESULTLOG, FIELD_OP) = 1
 			' Limits is the only results column off by default; debug data at index 9 keeps its
 			' current value.
-			showcolumn(RESULTLOG, 4) = 0
+			showcolumn(RESULTLOG, FIELD_LIMIT) = 0
 			
-			showcolumn(RESULTLOG, 5) = 1
+			showcolumn(RESULTLOG, FIELD_READING) = 1
 			' Index 10 is the stability column, so its slot is out of sequence with the boxes
 			' around it.
-			showcolumn(RESULTLOG, 10) = 1
-			showcolumn(RESULTLOG, 6) = 1
-			showcolumn(RESULTLOG, 7) = 1
-			showcolumn(RESULTLOG, 8) = 1
+			showcolumn(RESULTLOG, FIELD_STABILITY) = 1
+			showcolumn(RESULTLOG, FIELD_TEMP) = 1
+			showcolumn(RESULTLOG, FIELD_OD) = 1
+			showcolumn(RESULTLOG, FIELD_CONFIG) = 1
 		End If
 		SetupChks()
 	End Sub
 	
 	Private Sub butOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butOk.Click
 		If currentview = SYSTEMLOG Then
-			showcolumn(SYSTEMLOG, 2) = chkType.Checked
-			showcolumn(SYSTEMLOG, 3) = chkUser.Checked
+			showcolumn(SYSTEMLOG, FIELD_TYPE) = chkType.Checked
+			showcolumn(SYSTEMLOG, FIELD_USER) = chkUser.Checked
 		Else
-			showcolumn(RESULTLOG, 2) = chkBatch.Checked
-			showcolumn(RESULTLOG, 3) = chkOp.Checked
-			showcolumn(RESULTLOG, 4) = chkLimits.Checked
-			showcolumn(RESULTLOG, 5) = chkReading.Checked
+			showcolumn(RESULTLOG, FIELD_BATCH) = chkBatch.Checked
+			showcolumn(RESULTLOG, FIELD_OP) = chkOp.Checked
+			showcolumn(RESULTLOG, FIELD_LIMIT) = chkLimits.Checked
+			showcolumn(RESULTLOG, FIELD_READING) = chkReading.Checked
 			
-			showcolumn(RESULTLOG, 10) = chkStability.Checked
-			showcolumn(RESULTLOG, 6) = chkTemp.Checked
-			showcolumn(RESULTLOG, 7) = chkOD.Checked
-			showcolumn(RESULTLOG, 8) = chkConfig.Checked
+			showcolumn(RESULTLOG, FIELD_STABILITY) = chkStability.Checked
+			showcolumn(RESULTLOG, FIELD_TEMP) = chkTemp.Checked
+			showcolumn(RESULTLOG, FIELD_OD) = chkOD.Checked
+			showcolumn(RESULTLOG, FIELD_CONFIG) = chkConfig.Checked
 			' When this box is hidden it still holds the value SetupChks loaded, so the setting is
 			' written back unchanged.
-			showcolumn(RESULTLOG, 9) = chkShowRaw.Checked
+			showcolumn(RESULTLOG, FIELD_RAW) = chkShowRaw.Checked
 		End If
 		changed = True
 		Me.Close()
@@ -87,19 +87,19 @@ Friend Class frmColumns
 	Sub SetupChks()
 		If currentview = SYSTEMLOG Then
 			' Any nonzero entry counts as shown.
-			chkType.Checked = CBool(showcolumn(SYSTEMLOG, 2))
-			chkUser.Checked = CBool(showcolumn(SYSTEMLOG, 3))
+			chkType.Checked = CBool(showcolumn(SYSTEMLOG, FIELD_TYPE))
+			chkUser.Checked = CBool(showcolumn(SYSTEMLOG, FIELD_USER))
 		Else
-			chkBatch.Checked = CBool(showcolumn(RESULTLOG, 2))
-			chkOp.Checked = CBool(showcolumn(RESULTLOG, 3))
-			chkLimits.Checked = CBool(showcolumn(RESULTLOG, 4))
-			chkReading.Checked = CBool(showcolumn(RESULTLOG, 5))
+			chkBatch.Checked = CBool(showcolumn(RESULTLOG, FIELD_BATCH))
+			chkOp.Checked = CBool(showcolumn(RESULTLOG, FIELD_OP))
+			chkLimits.Checked = CBool(showcolumn(RESULTLOG, FIELD_LIMIT))
+			chkReading.Checked = CBool(showcolumn(RESULTLOG, FIELD_READING))
 			
-			chkStability.Checked = CBool(showcolumn(RESULTLOG, 10))
-			chkTemp.Checked = CBool(showcolumn(RESULTLOG, 6))
-			chkOD.Checked = CBool(showcolumn(RESULTLOG, 7))
-			chkConfig.Checked = CBool(showcolumn(RESULTLOG, 8))
-			chkShowRaw.Checked = CBool(showcolumn(RESULTLOG, 9))
+			chkStability.Checked = CBool(showcolumn(RESULTLOG, FIELD_STABILITY))
+			chkTemp.Checked = CBool(showcolumn(RESULTLOG, FIELD_TEMP))
+			chkOD.Checked = CBool(showcolumn(RESULTLOG, FIELD_OD))
+			chkConfig.Checked = CBool(showcolumn(RESULTLOG, FIELD_CONFIG))
+			chkShowRaw.Checked = CBool(showcolumn(RESULTLOG, FIELD_RAW))
 		End If
 	End Sub
 End Class

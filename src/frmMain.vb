@@ -356,8 +356,8 @@ ExportEnd:
 				If displayit Then
 					li = New ListViewItem(syslog(instrselected, j).date, "")
                     li.SubItems.Add(syslog(instrselected, j).time)
-                    If showcolumn(SYSTEMLOG, 2) <> 0 Then li.SubItems.Add(syslogentrytypes(instrumentAge(instrselected), syslog(instrselected, j).type))
-                    If showcolumn(SYSTEMLOG, 3) <> 0 Then li.SubItems.Add(syslog(instrselected, j).user)
+                    If showcolumn(SYSTEMLOG, FIELD_TYPE) <> 0 Then li.SubItems.Add(syslogentrytypes(instrumentAge(instrselected), syslog(instrselected, j).type))
+                    If showcolumn(SYSTEMLOG, FIELD_USER) <> 0 Then li.SubItems.Add(syslog(instrselected, j).user)
 					li.SubItems.Add(syslog(instrselected, j).text)
 					listview.Items.Add(li)
 				End If
@@ -390,9 +390,9 @@ ExportEnd:
 				If displayit Then
 					li = New ListViewItem(result(instrselected, j).date, "")
                     li.SubItems.Add(result(instrselected, j).time)
-                    If showcolumn(RESULTLOG, 2) <> 0 Then li.SubItems.Add(result(instrselected, j).batch)
-                    If showcolumn(RESULTLOG, 3) <> 0 Then li.SubItems.Add(result(instrselected, j).user)
-					If showcolumn(RESULTLOG, 4) <> 0 Then
+                    If showcolumn(RESULTLOG, FIELD_BATCH) <> 0 Then li.SubItems.Add(result(instrselected, j).batch)
+                    If showcolumn(RESULTLOG, FIELD_OP) <> 0 Then li.SubItems.Add(result(instrselected, j).user)
+					If showcolumn(RESULTLOG, FIELD_LIMIT) <> 0 Then
 						' Bit 1 maps to R, bit 2 to T and bit 4 to O. A high flag takes precedence
 						' over a low one, and "o" means neither is set. For example, limhi 1 with
 						' limlo 4 gives "Fail - R+/To/O-".
@@ -426,14 +426,14 @@ ExportEnd:
 							li.SubItems.Add("OK")
 						End If
 					End If
-					If showcolumn(RESULTLOG, 5) <> 0 Then
+					If showcolumn(RESULTLOG, FIELD_READING) <> 0 Then
 						temps = ""
 						variabledisplay(result(instrselected, j).reading, result(instrselected, j).numformat, temps)
 						li.SubItems.Add(temps)
 					End If
-					If showcolumn(RESULTLOG, 10) <> 0 Then li.SubItems.Add(result(instrselected, j).stabstatus)
-					If showcolumn(RESULTLOG, 6) <> 0 Then li.SubItems.Add(result(instrselected, j).temp(0))
-					If showcolumn(RESULTLOG, 7) <> 0 Then
+					If showcolumn(RESULTLOG, FIELD_STABILITY) <> 0 Then li.SubItems.Add(result(instrselected, j).stabstatus)
+					If showcolumn(RESULTLOG, FIELD_TEMP) <> 0 Then li.SubItems.Add(result(instrselected, j).temp(0))
+					If showcolumn(RESULTLOG, FIELD_OD) <> 0 Then
                         ' Values of -9999 or below are shown as a dash instead of a number.
                         If result(instrselected, j).od > -9999 Then
                             li.SubItems.Add(result(instrselected, j).od.ToString("0.0", ci))
@@ -441,14 +441,14 @@ ExportEnd:
                             li.SubItems.Add("-")
                         End If
                     End If
-                    If showcolumn(RESULTLOG, 8) <> 0 Then
+                    If showcolumn(RESULTLOG, FIELD_CONFIG) <> 0 Then
                         If Val(result(instrselected, j).temp(4)) > 0 Then
                             li.SubItems.Add((result(instrselected, j).selectedprofilename + "  (" + result(instrselected, j).selectedscale + " " + result(instrselected, j).selectedtc + " " + result(instrselected, j).temp(4).ToString(ci) + ")"))
                         Else
                             li.SubItems.Add((result(instrselected, j).selectedprofilename + "  (" + result(instrselected, j).selectedscale + " " + result(instrselected, j).selectedtc + ")"))
                         End If
                     End If
-					If showcolumn(RESULTLOG, 9) <> 0 Then
+					If showcolumn(RESULTLOG, FIELD_RAW) <> 0 Then
 						li.SubItems.Add(result(instrselected, j).misc(0).ToString("0.00", ci))
                         li.SubItems.Add(result(instrselected, j).misc(1).ToString("0.00", ci))
 						li.SubItems.Add(result(instrselected, j).misc(2).ToString("0.00000", ci))
@@ -483,21 +483,21 @@ ExportEnd:
 		If currentview = SYSTEMLOG Then
 			listview.Columns.Add("", "Date", 55)
 			listview.Columns.Add("", "Time", 60)
-            If showcolumn(SYSTEMLOG, 2) <> 0 Then listview.Columns.Add("", "Type", 80)
-            If showcolumn(SYSTEMLOG, 3) <> 0 Then listview.Columns.Add("", "User", 90)
+            If showcolumn(SYSTEMLOG, FIELD_TYPE) <> 0 Then listview.Columns.Add("", "Type", 80)
+            If showcolumn(SYSTEMLOG, FIELD_USER) <> 0 Then listview.Columns.Add("", "User", 90)
 			listview.Columns.Add("", "Text", Me.Width - 480)
 		Else
             listview.Columns.Add("", "Date", 55)
             listview.Columns.Add("", "Time", 60)
-            If showcolumn(RESULTLOG, 2) <> 0 Then listview.Columns.Add("", "Batch", 55)
-            If showcolumn(RESULTLOG, 3) <> 0 Then listview.Columns.Add("", "Op.", 55)
-            If showcolumn(RESULTLOG, 4) <> 0 Then listview.Columns.Add("", "Limits", 65)
-            If showcolumn(RESULTLOG, 5) <> 0 Then listview.Columns.Add("", "Reading", 65)
-            If showcolumn(RESULTLOG, 10) <> 0 Then listview.Columns.Add("", "Stability", 55)
-            If showcolumn(RESULTLOG, 6) <> 0 Then listview.Columns.Add("", "Temp.", 50)
-            If showcolumn(RESULTLOG, 7) <> 0 Then listview.Columns.Add("", "OD", 40)
-            If showcolumn(RESULTLOG, 8) <> 0 Then listview.Columns.Add("", "Config", 200)
-            If showcolumn(RESULTLOG, 9) <> 0 Then
+            If showcolumn(RESULTLOG, FIELD_BATCH) <> 0 Then listview.Columns.Add("", "Batch", 55)
+            If showcolumn(RESULTLOG, FIELD_OP) <> 0 Then listview.Columns.Add("", "Op.", 55)
+            If showcolumn(RESULTLOG, FIELD_LIMIT) <> 0 Then listview.Columns.Add("", "Limits", 65)
+            If showcolumn(RESULTLOG, FIELD_READING) <> 0 Then listview.Columns.Add("", "Reading", 65)
+            If showcolumn(RESULTLOG, FIELD_STABILITY) <> 0 Then listview.Columns.Add("", "Stability", 55)
+            If showcolumn(RESULTLOG, FIELD_TEMP) <> 0 Then listview.Columns.Add("", "Temp.", 50)
+            If showcolumn(RESULTLOG, FIELD_OD) <> 0 Then listview.Columns.Add("", "OD", 40)
+            If showcolumn(RESULTLOG, FIELD_CONFIG) <> 0 Then listview.Columns.Add("", "Config", 200)
+            If showcolumn(RESULTLOG, FIELD_RAW) <> 0 Then
                 listview.Columns.Add("", "pix", 60)
                 listview.Columns.Add("", "linpix", 60)
                 listview.Columns.Add("", "ns", 60)
@@ -626,21 +626,21 @@ ExportEnd:
 			filteropts(RESULTLOG, j) = 1
 		Next j
 		commsmode = commsmode_serial
-        showcolumn(SYSTEMLOG, 0) = 1
-        showcolumn(SYSTEMLOG, 1) = 1
-		showcolumn(SYSTEMLOG, 2) = 1
-		showcolumn(SYSTEMLOG, 3) = 1
-        showcolumn(SYSTEMLOG, 4) = 1
-        showcolumn(RESULTLOG, 0) = 1
-        showcolumn(RESULTLOG, 1) = 1
-		showcolumn(RESULTLOG, 2) = 1
-		showcolumn(RESULTLOG, 3) = 1
-		showcolumn(RESULTLOG, 4) = 0
-		showcolumn(RESULTLOG, 5) = 1
-		showcolumn(RESULTLOG, 10) = 1
-		showcolumn(RESULTLOG, 6) = 1
-		showcolumn(RESULTLOG, 7) = 1
-        showcolumn(RESULTLOG, 8) = 1
+        showcolumn(SYSTEMLOG, FIELD_DATE) = 1
+        showcolumn(SYSTEMLOG, FIELD_TIME) = 1
+		showcolumn(SYSTEMLOG, FIELD_TYPE) = 1
+		showcolumn(SYSTEMLOG, FIELD_USER) = 1
+        showcolumn(SYSTEMLOG, FIELD_TEXT) = 1
+        showcolumn(RESULTLOG, FIELD_DATE) = 1
+        showcolumn(RESULTLOG, FIELD_TIME) = 1
+		showcolumn(RESULTLOG, FIELD_BATCH) = 1
+		showcolumn(RESULTLOG, FIELD_OP) = 1
+		showcolumn(RESULTLOG, FIELD_LIMIT) = 0
+		showcolumn(RESULTLOG, FIELD_READING) = 1
+		showcolumn(RESULTLOG, FIELD_STABILITY) = 1
+		showcolumn(RESULTLOG, FIELD_TEMP) = 1
+		showcolumn(RESULTLOG, FIELD_OD) = 1
+        showcolumn(RESULTLOG, FIELD_CONFIG) = 1
         copyheadings = 0
 		exportfiletype(SYSTEMLOG) = EXPORTTYPE_CSV
 		exportfiletype(RESULTLOG) = EXPORTTYPE_CSV
