@@ -40,23 +40,23 @@ Friend Class frmFilter
             If instrumentAge(instrselected) = InstrumentVersion.OldType Then
                 ' Slot order differs by instrument age: old uses slots 1 to 8, new uses 1 to 7
                 ' with Information at 5 and Security at 6.
-                filteropts(SYSTEMLOG, 1) = chkOldCalib.CheckState
-                filteropts(SYSTEMLOG, 2) = chkOldConfig.CheckState
-                filteropts(SYSTEMLOG, 3) = chkOldError.CheckState
-                filteropts(SYSTEMLOG, 4) = chkOldPower.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_CALIB) = chkOldCalib.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_CONFIG) = chkOldConfig.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_ERROR) = chkOldError.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_POWER) = chkOldPower.CheckState
                 ' The single Data Saved box drives both slots 5 and 6 for old instruments.
-                filteropts(SYSTEMLOG, 5) = chkOldDataSaved.CheckState
-                filteropts(SYSTEMLOG, 6) = chkOldDataSaved.CheckState
-                filteropts(SYSTEMLOG, 8) = chkOldSecurity.CheckState
-                filteropts(SYSTEMLOG, 7) = chkOldInfo.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_APPSAVE) = chkOldDataSaved.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_FACTSAVE) = chkOldDataSaved.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_SECURITY) = chkOldSecurity.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_OLD_INFO) = chkOldInfo.CheckState
             Else
-                filteropts(SYSTEMLOG, 1) = chkNewCalib.CheckState
-                filteropts(SYSTEMLOG, 2) = chkNewConfig.CheckState
-                filteropts(SYSTEMLOG, 3) = chkNewError.CheckState
-                filteropts(SYSTEMLOG, 4) = chkNewPower.CheckState
-                filteropts(SYSTEMLOG, 6) = chkNewSecurity.CheckState
-                filteropts(SYSTEMLOG, 5) = chkNewInfo.CheckState
-                filteropts(SYSTEMLOG, 7) = chkNewFileSaved.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_CALIB) = chkNewCalib.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_CONFIG) = chkNewConfig.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_ERROR) = chkNewError.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_POWER) = chkNewPower.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_SECURITY) = chkNewSecurity.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_INFO) = chkNewInfo.CheckState
+                filteropts(SYSTEMLOG, LOGENTRY_FILESAVED) = chkNewFileSaved.CheckState
 
             End If
         End If
@@ -68,50 +68,50 @@ Friend Class frmFilter
     End Sub
 
     Private Sub chkCalib_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldCalib.CheckStateChanged
-        If chkOldCalib.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldCalib.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkConfig_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldConfig.CheckStateChanged
-        If chkOldConfig.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldConfig.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkDataSaved_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldDataSaved.CheckStateChanged
-        If chkOldDataSaved.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldDataSaved.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkError_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldError.CheckStateChanged
-        If chkOldError.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldError.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkInfo_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldInfo.CheckStateChanged
-        If chkOldInfo.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldInfo.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkPower_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldPower.CheckStateChanged
-        If chkOldPower.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldPower.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkSecurity_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldSecurity.CheckStateChanged
-        If chkOldSecurity.CheckState = 0 Then chkOldShowAll.CheckState = 0
+        If chkOldSecurity.CheckState = CheckState.Unchecked Then chkOldShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkNew_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkNewCalib.CheckStateChanged, chkNewConfig.CheckStateChanged, chkNewError.CheckStateChanged, chkNewPower.CheckStateChanged, chkNewSecurity.CheckStateChanged, chkNewInfo.CheckStateChanged, chkNewFileSaved.CheckStateChanged
-        If eventSender.CheckState = 0 Then chkNewShowAll.CheckState = 0
+        If eventSender.CheckState = CheckState.Unchecked Then chkNewShowAll.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkShowAll_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkOldShowAll.CheckStateChanged, chkNewShowAll.CheckStateChanged
         ' Only ticking fans out to the type boxes, and unticking Show All leaves them as they are.
         ' The boxes ticked here fire their own handlers, but those only react to an unticked
         ' state.
-        If eventSender.CheckState = 1 Then
+        If eventSender.CheckState = CheckState.Checked Then
             If instrumentAge(instrselected) = InstrumentVersion.OldType Then
-                chkOldCalib.CheckState = 1
-                chkOldConfig.CheckState = 1
-                chkOldError.CheckState = 1
-                chkOldPower.CheckState = 1
-                chkOldDataSaved.CheckState = 1
-                chkOldSecurity.CheckState = 1
-                chkOldInfo.CheckState = 1
+                chkOldCalib.CheckState = CheckState.Checked
+                chkOldConfig.CheckState = CheckState.Checked
+                chkOldError.CheckState = CheckState.Checked
+                chkOldPower.CheckState = CheckState.Checked
+                chkOldDataSaved.CheckState = CheckState.Checked
+                chkOldSecurity.CheckState = CheckState.Checked
+                chkOldInfo.CheckState = CheckState.Checked
             Else
-                chkNewCalib.CheckState = 1
-                chkNewConfig.CheckState = 1
-                chkNewError.CheckState = 1
-                chkNewPower.CheckState = 1
-                chkNewSecurity.CheckState = 1
-                chkNewInfo.CheckState = 1
-                chkNewFileSaved.CheckState = 1
+                chkNewCalib.CheckState = CheckState.Checked
+                chkNewConfig.CheckState = CheckState.Checked
+                chkNewError.CheckState = CheckState.Checked
+                chkNewPower.CheckState = CheckState.Checked
+                chkNewSecurity.CheckState = CheckState.Checked
+                chkNewInfo.CheckState = CheckState.Checked
+                chkNewFileSaved.CheckState = CheckState.Checked
             End If
         End If
     End Sub
@@ -126,26 +126,26 @@ Friend Class frmFilter
                 picSysLogOld.Visible = True
                 picSysLogNew.Visible = False
 
-                chkOldCalib.CheckState = filteropts(SYSTEMLOG, 1)
-                chkOldConfig.CheckState = filteropts(SYSTEMLOG, 2)
-                chkOldError.CheckState = filteropts(SYSTEMLOG, 3)
-                chkOldPower.CheckState = filteropts(SYSTEMLOG, 4)
+                chkOldCalib.CheckState = filteropts(SYSTEMLOG, LOGENTRY_OLD_CALIB)
+                chkOldConfig.CheckState = filteropts(SYSTEMLOG, LOGENTRY_OLD_CONFIG)
+                chkOldError.CheckState = filteropts(SYSTEMLOG, LOGENTRY_OLD_ERROR)
+                chkOldPower.CheckState = filteropts(SYSTEMLOG, LOGENTRY_OLD_POWER)
                 ' Old instruments show Data Saved as ticked if either slot 5 or slot 6 is set.
-                chkOldDataSaved.CheckState = (filteropts(SYSTEMLOG, 5) Or filteropts(SYSTEMLOG, 6))
-                chkOldSecurity.CheckState = filteropts(SYSTEMLOG, 8)
-                chkOldInfo.CheckState = filteropts(SYSTEMLOG, 7)
+                chkOldDataSaved.CheckState = (filteropts(SYSTEMLOG, LOGENTRY_OLD_APPSAVE) Or filteropts(SYSTEMLOG, LOGENTRY_OLD_FACTSAVE))
+                chkOldSecurity.CheckState = filteropts(SYSTEMLOG, LOGENTRY_OLD_SECURITY)
+                chkOldInfo.CheckState = filteropts(SYSTEMLOG, LOGENTRY_OLD_INFO)
                 lastOpt = 8
             Else
                 picSysLogOld.Visible = False
                 picSysLogNew.Visible = True
 
-                chkNewCalib.CheckState = filteropts(SYSTEMLOG, 1)
-                chkNewConfig.CheckState = filteropts(SYSTEMLOG, 2)
-                chkNewError.CheckState = filteropts(SYSTEMLOG, 3)
-                chkNewPower.CheckState = filteropts(SYSTEMLOG, 4)
-                chkNewSecurity.CheckState = filteropts(SYSTEMLOG, 6)
-                chkNewInfo.CheckState = filteropts(SYSTEMLOG, 5)
-                chkNewFileSaved.CheckState = filteropts(SYSTEMLOG, 7)
+                chkNewCalib.CheckState = filteropts(SYSTEMLOG, LOGENTRY_CALIB)
+                chkNewConfig.CheckState = filteropts(SYSTEMLOG, LOGENTRY_CONFIG)
+                chkNewError.CheckState = filteropts(SYSTEMLOG, LOGENTRY_ERROR)
+                chkNewPower.CheckState = filteropts(SYSTEMLOG, LOGENTRY_POWER)
+                chkNewSecurity.CheckState = filteropts(SYSTEMLOG, LOGENTRY_SECURITY)
+                chkNewInfo.CheckState = filteropts(SYSTEMLOG, LOGENTRY_INFO)
+                chkNewFileSaved.CheckState = filteropts(SYSTEMLOG, LOGENTRY_FILESAVED)
                 lastOpt = 7
             End If
 
@@ -157,9 +157,9 @@ Friend Class frmFilter
 
             If allticked Then
                 If instrumentAge(instrselected) = InstrumentVersion.OldType Then
-                    chkOldShowAll.CheckState = 1
+                    chkOldShowAll.CheckState = CheckState.Checked
                 Else
-                    chkNewShowAll.CheckState = 1
+                    chkNewShowAll.CheckState = CheckState.Checked
                 End If
             End If
 
