@@ -12,8 +12,8 @@ Friend Class frmDelete
 		Dim inp(8192) As Boolean
 		Dim j As Integer
 		
-		Dim resultcopy(8192) As resulttype
-		Dim syslogcopy(8192) As syslogtype
+		Dim resultcopy(RESULTMAXSTORED) As resulttype
+		Dim syslogcopy(SYSLOGMAXSTORED) As syslogtype
 		
 		' Neither option starts checked, so the user must pick one before anything is deleted.
 		If optAllResults.Checked = True Or optUpto.Checked = True Then

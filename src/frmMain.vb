@@ -128,12 +128,12 @@ ExportEnd:
 						instrsoftware(i) = instrsoftware(i + 1)
                         resultlast(i) = resultlast(i + 1)
                         resultnoof(i) = resultnoof(i + 1)
-                        For j = 0 To 8192
+                        For j = 0 To RESULTMAXSTORED
                             result(i, j) = result(i + 1, j)
                         Next j
                         sysloglast(i) = sysloglast(i + 1)
                         syslognoof(i) = syslognoof(i + 1)
-                        For j = 0 To 8192
+                        For j = 0 To SYSLOGMAXSTORED
                             syslog(i, j) = syslog(i + 1, j)
                         Next j
 					Next i
@@ -838,7 +838,7 @@ PathDone:
                 Input(ff, syslognoof(i))
                 ' At most 8192 system log entries are kept per instrument, and any further entries
                 ' in the file are not read.
-                If syslognoof(i) > 8192 Then syslognoof(i) = 8192
+                If syslognoof(i) > SYSLOGMAXSTORED Then syslognoof(i) = SYSLOGMAXSTORED
                 For j = 0 To syslognoof(i) - 1
                     Input(ff, syslog(i, j).type)
                     Input(ff, syslog(i, j).date)

@@ -118,7 +118,7 @@ Friend Class frmSettings
         Dim temp As String
 
         ' Once 100 addresses are used, clicking Add does nothing and shows no message.
-        If noOfIPAddressesUsed() < 100 Then
+        If noOfIPAddressesUsed() < NOOFINSTRMAX Then
             ' Get the new address
             temp = InputBox("Enter IP address of instrument.")
 
